@@ -1,0 +1,55 @@
+Partial Class SettingsDlg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbSurfaceTemperature As System.Windows.Forms.TextBox
+    Friend WithEvents lblSurfaceTemp As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cbTpControlType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents tbCuvFlow As System.Windows.Forms.TextBox
+    Friend WithEvents lblFlowUnits As System.Windows.Forms.Label
+    Friend WithEvents lblCuvFlow As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btn7 As System.Windows.Forms.Label
+    Friend WithEvents btn8 As System.Windows.Forms.Label
+    Friend WithEvents btn5 As System.Windows.Forms.Label
+    Friend WithEvents btn6 As System.Windows.Forms.Label
+    Friend WithEvents btn4 As System.Windows.Forms.Label
+    Friend WithEvents btn3 As System.Windows.Forms.Label
+    Friend WithEvents btn2 As System.Windows.Forms.Label
+    Friend WithEvents btn1 As System.Windows.Forms.Label
+    Friend WithEvents tbCuvFlowIR As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cbCO2rModeIR As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents tbInsectWgt As System.Windows.Forms.TextBox
+    Friend WithEvents tbAnFlowIR As System.Windows.Forms.TextBox
+    Friend WithEvents tbH2OrOptionIR As System.Windows.Forms.TextBox
+    Friend WithEvents cbZeroModeIR As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents cbH2OrModeIR As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCO2rUnitsIR As System.Windows.Forms.Label
+    Friend WithEvents lblH2OrUnitsIR As System.Windows.Forms.Label
+    Friend WithEvents tbCO2rOptionIR As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents tbNumInsects As System.Windows.Forms.TextBox
+    Friend WithEvents lblCF As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+End Class

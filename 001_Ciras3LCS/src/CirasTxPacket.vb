@@ -629,6 +629,18 @@ Public Class CirasTxPacket
         End Get
     End Property
 
+    ' Named slots: eScanMode is an E line's code, eParF the M column that carries PAR.
+    Public Enum EFields
+        eScanMode = 1
+        eParF = 16
+    End Enum
+
+    Public ReadOnly Property FieldVal(ByVal aField As EFields) As String
+        Get
+            Return mFields(aField)
+        End Get
+    End Property
+
     Public Property StatusString() As String
         Get
             Return mStatusString

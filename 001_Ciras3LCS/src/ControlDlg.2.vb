@@ -182,10 +182,10 @@ Partial Public Class ControlDlg
             Case Keys.F3
                 If FormValidated() Then
                     'Update the Environmental Control Set
-                    gMainForm.QueStatus("Updating Environmental Control Values...", Globals.GPreInstruct.eNoInstruction)
+                    gMainForm.QueStatus("Updating Environmental Control Values...", 1)
                     ' The S9 enable line is queued before the S4 line, and the two are sent in
                     ' queue order.
-                    Dim lcmd As String = mSettings.BuildS9Line(CirasLcsSettings.EEnableDisable.eEnable) 'Enable Env Ctrl
+                    Dim lcmd As String = mSettings.BuildS9Line(1) 'Enable Env Ctrl
                     gMainForm.QueXmitCmd(lcmd)
                     lcmd = mSettings.BuildS4Line 'Send S4 line
                     gMainForm.QueXmitCmd(lcmd)

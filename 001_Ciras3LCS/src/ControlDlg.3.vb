@@ -70,8 +70,8 @@ Partial Public Class ControlDlg
 				End Select
 
 			Case CirasLcsSettings.EAccId.e18CFM, CirasLcsSettings.EAccId.e18x25CFM, CirasLcsSettings.EAccId.e7x25CFM, _
-				CirasLcsSettings.EAccId.eNone, CirasLcsSettings.EAccId.ePLC3, CirasLcsSettings.EAccId.ePLC4, _
-				CirasLcsSettings.EAccId.ePLC4N, CirasLcsSettings.EAccId.ePLC6, CirasLcsSettings.EAccId.ePLC6a
+				CirasLcsSettings.EAccId.eAO, _
+				CirasLcsSettings.EAccId.eCFM To CirasLcsSettings.EAccId.ePLC_last
 
 				' Assigning SelectedItem raises cbCO2_SelectedValueChanged. The item equals
 				' CO2ReferenceMode, so that handler does nothing. If the stored mode is not in the
@@ -149,8 +149,8 @@ Partial Public Class ControlDlg
 				End Select
 
 			Case CirasLcsSettings.EAccId.e18CFM, CirasLcsSettings.EAccId.e18x25CFM, CirasLcsSettings.EAccId.e7x25CFM, _
-				CirasLcsSettings.EAccId.eNone, CirasLcsSettings.EAccId.ePLC3, CirasLcsSettings.EAccId.ePLC4, _
-				CirasLcsSettings.EAccId.ePLC4N, CirasLcsSettings.EAccId.ePLC6, CirasLcsSettings.EAccId.ePLC6a
+				CirasLcsSettings.EAccId.eAO, _
+				CirasLcsSettings.EAccId.eCFM To CirasLcsSettings.EAccId.ePLC_last
 
 				If (cbH2O.SelectedIndex = -1) Then
 					cbH2O.Items.Clear()

@@ -23,9 +23,9 @@ Public Class SetCustomVarsDlg
             ' which is why Load restores the title itself.
             If Value = True Then
                 Select Case Globals.gPersistantSettings.AccessoryId
-                    ' The range match depends on enum order. Any EAccId member whose value falls
-                    ' between e19CFM and e199CFM also marks the title.
-                    Case CirasLcsSettings.EAccId.e19CFM To CirasLcsSettings.EAccId.e199CFM, _
+                    ' Each CFM accessory
+                    ' listed here also marks the title.
+                    Case CirasLcsSettings.EAccId.eCFM, CirasLcsSettings.EAccId.ePLC318CFM, CirasLcsSettings.EAccId.ePLC318x25CFM, CirasLcsSettings.EAccId.ePLC37x25CFM, CirasLcsSettings.EAccId.ePLC3B18CFM, CirasLcsSettings.EAccId.ePLC3B18x25CFM, CirasLcsSettings.EAccId.ePLC3B7x25CFM, _
                     CirasLcsSettings.EAccId.e18CFM, _
                     CirasLcsSettings.EAccId.e18x25CFM, _
                     CirasLcsSettings.EAccId.e7x25CFM
@@ -158,7 +158,7 @@ Public Class SetCustomVarsDlg
         Modified = False
 
         Select Case gPersistantSettings.AccessoryId
-            Case CirasLcsSettings.EAccId.e19CFM To CirasLcsSettings.EAccId.e199CFM, _
+            Case CirasLcsSettings.EAccId.eCFM, CirasLcsSettings.EAccId.ePLC318CFM, CirasLcsSettings.EAccId.ePLC318x25CFM, CirasLcsSettings.EAccId.ePLC37x25CFM, CirasLcsSettings.EAccId.ePLC3B18CFM, CirasLcsSettings.EAccId.ePLC3B18x25CFM, CirasLcsSettings.EAccId.ePLC3B7x25CFM, _
             CirasLcsSettings.EAccId.e18CFM, _
             CirasLcsSettings.EAccId.e18x25CFM, _
             CirasLcsSettings.EAccId.e7x25CFM

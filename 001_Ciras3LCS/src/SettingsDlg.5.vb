@@ -822,8 +822,8 @@ Partial Public Class SettingsDlg
 
             ' These accessories get only a probe type here and match no tab page below, so the tab
             ' control is left empty.
-            Case CirasLcsSettings.EAccId.eCustom1, CirasLcsSettings.EAccId.eMDL
-                mSettings.ProbeType = eProbeType.e600
+            Case CirasLcsSettings.EAccId.ePAR To CirasLcsSettings.EAccId.ePROBES_last
+                mSettings.ProbeType = 1
 
         End Select
 
@@ -919,7 +919,7 @@ Partial Public Class SettingsDlg
                 lblLightIntensityUnits.Location = New Point(639, 152)
             Case CirasLcsSettings.EAccId.eCPY4, CirasLcsSettings.EAccId.eCPY4STP1, CirasLcsSettings.EAccId.eCPY5, CirasLcsSettings.EAccId.eSRC1, CirasLcsSettings.EAccId.eSRC1STP1, CirasLcsSettings.EAccId.eSRC2
                 TabControl1.TabPages.Add(tpClosed)
-            Case CirasLcsSettings.EAccId.eCustom1, CirasLcsSettings.EAccId.eMDL
+            Case CirasLcsSettings.EAccId.ePAR To CirasLcsSettings.EAccId.ePROBES_last
         End Select
 
         ' Cleared only here, after every control has been filled.

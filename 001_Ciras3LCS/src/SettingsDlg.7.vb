@@ -338,7 +338,7 @@ Partial Public Class SettingsDlg
             End If
 
             'set temperature options
-            If mSettings.ProbeType = CirasLcsSettings.EProbe.eLCF OrElse mSettings.ProbeType = CirasLcsSettings.EProbe.eLCR6 OrElse mSettings.ProbeType = CirasLcsSettings.EProbe.eLightScanner Then
+            If mSettings.ProbeType = 5 OrElse mSettings.ProbeType = 7 OrElse mSettings.ProbeType = 8 Then
                 ' Only these three probe types reach this check. It is also skipped when the box
                 ' is disabled, so a disabled temperature box cannot block the other settings.
                 If success AndAlso tbSetTemp.Enabled Then

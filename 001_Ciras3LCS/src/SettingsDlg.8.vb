@@ -40,7 +40,7 @@ Partial Public Class SettingsDlg
                 Me.Close()
 
             Case Keys.F3 'Import settings
-                TransferFileDlg = New TransferFileDialog(TransferFileDialog.ETransferMode.eReadSettings)
+                TransferFileDlg = New TransferFileDialog(3)
                 TransferFileDlg.ShowDialog()  'Call Dialog and get user files
                 TransferFileDlg.Dispose()
                 ' Controls are reloaded after the import dialog closes, whatever the user did in
@@ -244,11 +244,11 @@ Partial Public Class SettingsDlg
                                 Case CirasLcsSettings.EAccId.e18CFM, CirasLcsSettings.EAccId.e18x25CFM, CirasLcsSettings.EAccId.e7x25CFM
                                     'Fixed based on how many files they want to save for the single file models
                                     Select Case CfmDlg.cbInitialCfm.SelectedIndex
-                                        Case SetCFMDlg.ECfmInitial.e1
+                                        Case 0
                                             Settings.CfmRepeatedCalc = 1
-                                        Case SetCFMDlg.ECfmInitial.e2
+                                        Case 1
                                             Settings.CfmRepeatedCalc = 2
-                                        Case SetCFMDlg.ECfmInitial.e4
+                                        Case 2
                                             Settings.CfmRepeatedCalc = 4
                                     End Select
                                 Case Else

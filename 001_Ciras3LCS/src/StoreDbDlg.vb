@@ -243,30 +243,30 @@ Public Class StoreDbDlg
 
             ' Fields are fixed-width digit strings with an implied decimal point, here after four
             ' integer digits, so "03851234" becomes 385.1234.
-            StrTmp = aData.Item(7).Substring(0, 4) + "." + aData.Item(7).Substring(4)
+            StrTmp = aData(7).Substring(0, 4) + "." + aData(7).Substring(4)
             CO2r = Double.Parse(StrTmp)
 
             ' The first character is a sign flag, "0" for positive and anything else for negative.
             ' Three integer digits follow, and the value is a difference from CO2r.
-            If (aData.Item(8).Substring(0, 1) = "0") Then
+            If (aData(8).Substring(0, 1) = "0") Then
                 StrTmp = "+"
             Else
                 StrTmp = "-"
             End If
-            StrTmp += aData.Item(8).Substring(1, 3) + "." + aData.Item(8).Substring(4)
+            StrTmp += aData(8).Substring(1, 3) + "." + aData(8).Substring(4)
             CO2aDiff = Double.Parse(StrTmp)
             CO2a = CO2r + CO2aDiff      'cause this is expressed as a difference. 
 
             ' H2O uses two integer digits, and item 11 has two again after its sign flag.
-            StrTmp = aData.Item(10).Substring(0, 2) + "." + aData.Item(10).Substring(2)
+            StrTmp = aData(10).Substring(0, 2) + "." + aData(10).Substring(2)
             H2Or = Double.Parse(StrTmp)
 
-            If (aData.Item(11).Substring(0, 1) = "0") Then
+            If (aData(11).Substring(0, 1) = "0") Then
                 StrTmp = "+"
             Else
                 StrTmp = "-"
             End If
-            StrTmp += aData.Item(11).Substring(1, 2) + "." + aData.Item(11).Substring(3)
+            StrTmp += aData(11).Substring(1, 2) + "." + aData(11).Substring(3)
             Dim H2OaDiff As Double = Double.Parse(StrTmp)
             H2Oa = H2Or + H2OaDiff
 
@@ -304,8 +304,8 @@ Public Class StoreDbDlg
 
         ' Only type 1 lines advance the state machine. Any other k line is logged, and
         ' eGetDbOffsets keeps waiting.
-        If (aData.Item(1) = 1) Then    'we are intereste if it is the diff bal line (1) and not the gains line (2)
-            typeString = aData.Item(8).Substring(0, 32)
+        If (aData(1) = 1) Then    'we are intereste if it is the diff bal line (1) and not the gains line (2)
+            typeString = aData(8).Substring(0, 32)
             Try
                 CO2slopeString = typeString.Substring(0, 8)      ' "838D82AE"
                 CO2offsetString = typeString.Substring(8, 8)

@@ -124,8 +124,8 @@ namespace VelreNo.Windows.Forms
 			// 
 			this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit;
 
-			this.Controls.Add(this.VarUnits);
 			this.Controls.Add(this.VarValue);
+			this.Controls.Add(this.VarUnits);
 			this.Controls.Add(this.VarName);
 
 			this.Name = "VellabexLabel";

@@ -1,4 +1,4 @@
-Public Class MsgDlg
+Public Class OKDlg
 
     Public Sub New()
         MyBase.New()

@@ -37,8 +37,43 @@ Public Class SerialDataRx
         lThread.Start()
     End Sub
 
+    ''' <summary>
+    ''' Polls the port (DataReceived never fires under Mono) and leaves it alone while the bootloader
+    ''' has it (gCypressActive).
+    ''' </summary>
     Private Sub ThreadProc()
+        Do Until mThreadStop OrElse gAppExitting
+            Try
+                If Not gCypressActive AndAlso gMainForm.SerialPort1.IsOpen AndAlso gMainForm.SerialPort1.BytesToRead > 0 Then
+                    AddText(gMainForm.SerialPort1.ReadExisting())
+                End If
+            Catch ex As Exception
+                LogFile.DebugLogWriteLine("SerialDataRx: " & ex.Message, ETrace.eShowErrors)
+            End Try
+            Thread.Sleep(20)
+        Loop
+    End Sub
 
+    ''' <summary>
+    ''' Joins the text to what is kept in gSerialDataRxString, queues each whole line (ended by CR,
+    ''' or LF) in gRxQ and hands over to the form.
+    ''' </summary>
+    Public Sub AddText(ByVal aText As String)
+        Dim lLines As Integer = 0
+        gSerialDataRxString &= aText
+        Dim lEnd As Integer = gSerialDataRxString.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf})
+        While lEnd >= 0
+            Dim lLine As String = gSerialDataRxString.Substring(0, lEnd)
+            gSerialDataRxString = gSerialDataRxString.Substring(lEnd + 1)
+            If lLine.Trim().Length > 0 Then
+                SyncLock gRxQ
+                    gRxQ.Enqueue(New TaggedString(lLine))
+                End SyncLock
+                lLines += 1
+            End If
+            lEnd = gSerialDataRxString.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf})
+        End While
+        If lLines > 0 Then mFormCaller.BeginInvoke(mCallback, New Object() {Me, EventArgs.Empty})
     End Sub
 
 End Class

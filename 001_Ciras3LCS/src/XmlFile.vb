@@ -22,7 +22,7 @@ Module XmlFile
             DebugLogWriteLineTS("Recording to file:" & gDataFilePath & gDataFileName, ETrace.eShowInfo)
             ' FileMode.Create truncates an existing file of the same name.
             gDataFileStream = New IO.FileStream(gDataFilePath & gDataFileName, IO.FileMode.Create)
-            aStrmWrtr = New IO.StreamWriter(gDataFileStream)
+            aStrmWrtr = New IO.StreamWriter(gDataFileStream) With {.NewLine = vbCrLf}
             ' Finally closes only the FileStream and never the writer, so AutoFlush is what moves
             ' each line out of the writer's buffer before that close. Without it the text would be
             ' lost.
@@ -88,7 +88,7 @@ Module XmlFile
             ' FileMode.Open keeps the existing contents and throws if the file is gone. Writes
             ' past the end extend the file.
             gDataFileStream = New IO.FileStream(gDataFilePath & gDataFileName, IO.FileMode.Open)
-            aStrmWrtr = New IO.StreamWriter(gDataFileStream)
+            aStrmWrtr = New IO.StreamWriter(gDataFileStream) With {.NewLine = vbCrLf}
             aStrmWrtr.AutoFlush = True
             ' "</PelreZoCiras3>" is 16 bytes, and WriteLine adds a 2-byte CR LF, so the tag line
             ' is 18 bytes. Seeking back 20 therefore also steps over the line break before the
@@ -220,7 +220,7 @@ Module XmlFile
 
         Try
             gDataFileStream = New IO.FileStream(gDataFilePath & gDataFileName, IO.FileMode.Open)
-            aStrmWrtr = New IO.StreamWriter(gDataFileStream)
+            aStrmWrtr = New IO.StreamWriter(gDataFileStream) With {.NewLine = vbCrLf}
             aStrmWrtr.AutoFlush = True
             aStrmWrtr.BaseStream.Seek(-20, IO.SeekOrigin.End)
 
@@ -305,7 +305,7 @@ Module XmlFile
 
         Try
             gDataFileStream = New System.IO.FileStream(gDataFilePath & gDataFileName, System.IO.FileMode.Open)
-            aStrmWrtr = New System.IO.StreamWriter(gDataFileStream)
+            aStrmWrtr = New System.IO.StreamWriter(gDataFileStream) With {.NewLine = vbCrLf}
             aStrmWrtr.AutoFlush = True
             aStrmWrtr.BaseStream.Seek(-20, System.IO.SeekOrigin.End)
 

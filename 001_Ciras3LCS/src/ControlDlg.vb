@@ -81,10 +81,10 @@ Partial Public Class ControlDlg
     Friend WithEvents Label43 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' This field is Public and has no initializer, so it stays Nothing until something assigns it,
-    ''' and any read before then throws NullReferenceException.
+    ''' Starts as a blank set, so the TextChanged handlers that InitializeComponent raises have one
+    ''' to mark; the caller assigns the real one before showing the dialog.
     ''' </summary>
-    Public mSettings As CirasLcsSettings
+    Public mSettings As CirasLcsSettings = New CirasLcsSettings
     ''' <summary>
     ''' This starts as True and nothing in this class changes it, so a value of False can only come
     ''' from outside.

@@ -129,9 +129,9 @@ Public Class HelpDlg
     Private Sub HelpDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lHelpfilename As String = ""
         Dim lHelpFullPath As String = ""
-        ' A disabled browser takes no clicks or scrolling, so pages change only through F3 and F4.
+        ' The browser takes no focus and no shortcuts, so pages change only through F3 and F4.
         Me.WebBrowser1.TabStop = False
-        Me.WebBrowser1.Enabled = False
+        Me.WebBrowser1.WebBrowserShortcutsEnabled = False
 
         Select Case mTopic
             Case ETopics.eCalibrations
@@ -267,9 +267,11 @@ Public Class HelpDlg
         End If
     End Sub
     ''' <summary>
-    ''' Both handlers pass keys to AllKeyDown, so function keys work whichever control has focus.
+    ''' The form previews every key (KeyPreview) and handles it, so function keys work once whichever
+    ''' control has focus.
     ''' </summary>
-    Private Sub btnF1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles WebBrowser1.KeyDown
+    Private Sub btnF1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        e.Handled = True
         AllKeyDown(e.KeyData)
     End Sub
     Private Sub lbLog_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lbLog.KeyDown

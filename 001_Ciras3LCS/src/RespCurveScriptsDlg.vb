@@ -73,13 +73,9 @@ Public Class RespCurveScriptsDlg
     ''' then lists the folder again with that file chosen (which reads it back into the grids).
     ''' </summary>
     Public Sub SaveScript(ByVal aName As String)
-        ' A row typed into the grid joins its table only when its edit ends; the empty new row
-        ' stays out.
         For Each lGrid As DataGridView In New DataGridView() {dgvDesc, dgvLevels, dgvCfm}
             lGrid.EndEdit()
-            If lGrid.CurrentRow IsNot Nothing AndAlso Not lGrid.CurrentRow.IsNewRow Then
-                BindingContext(lGrid.DataSource).EndCurrentEdit()
-            End If
+            BindingContext(lGrid.DataSource).EndCurrentEdit()
         Next
         Directory.CreateDirectory(mScriptFolder)
         mScript.GetDS().WriteXml(Path.Combine(mScriptFolder, aName & ".xml"))
@@ -107,6 +103,14 @@ Public Class RespCurveScriptsDlg
                         lDlg.Dispose()
                     End Try
                 End If
+            Case Keys.F4 'Add Level, numbered after the last one
+                dgvLevels.EndEdit()
+                mScript.GetDataDT().Rows.Add(New Object() {CStr(mScript.GetDataDT().Rows.Count + 1)})
+            Case Keys.F5 'Delete Level
+                If dgvLevels.CurrentRow IsNot Nothing Then
+                    dgvLevels.EndEdit()
+                    mScript.GetDataDT().Rows.Remove(CType(dgvLevels.CurrentRow.DataBoundItem, DataRowView).Row)
+                End If
             Case Keys.F8 'Help
                 Dim lHelpDlg As New HelpDlg(HelpDlg.ETopics.eScripts)
                 lHelpDlg.ShowDialog()
@@ -116,13 +120,14 @@ Public Class RespCurveScriptsDlg
         Return True
     End Function
 
-    ' KeyPreview is on, so the function keys reach here from the grids and the boxes too.
-    Private Sub RespCurveScriptsDlg_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        e.Handled = AllKeyDown(e.KeyData)
-    End Sub
+    ' Function keys from every control, a grid cell being edited included (under Mono the grid
+    ' keeps those keys from KeyPreview and KeyDown).
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Return AllKeyDown(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 
     ' btn1..btn8 stand for F1..F8.
-    Private Sub btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn1.Click, btn2.Click, btn3.Click, btn8.Click
+    Private Sub btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn1.Click, btn2.Click, btn3.Click, btn4.Click, btn5.Click, btn8.Click
         AllKeyDown(Keys.F1 + CInt(CType(sender, Label).Name.Substring(3)) - 1)
     End Sub
 

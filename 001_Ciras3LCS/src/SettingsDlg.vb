@@ -114,10 +114,10 @@ Partial Public Class SettingsDlg
 
 #Region "Class Declarations, Variables"
     ''' <summary>
-    ''' This field is Nothing until it is assigned, so reading it before then throws a
-    ''' NullReferenceException.
+    ''' Starts as a blank set, so the TextChanged handlers that InitializeComponent raises have one
+    ''' to mark; the caller assigns the real one through Settings.
     ''' </summary>
-    Private mSettings As Ciras3_LCS.CirasLcsSettings
+    Private mSettings As Ciras3_LCS.CirasLcsSettings = New Ciras3_LCS.CirasLcsSettings
     ''' <summary>
     ''' An ArrayList stores its items as Object. Each item needs a cast when it is read back, and
     ''' the cast fails at run time if an item of a different type was added. The field is also

@@ -11,7 +11,7 @@ Public Class CirasTxPacketm1
     Public Sub New(ByVal aString As String, ByVal aDT As DateTime)
         MyBase.New(aString, aDT)
         If (Me.FieldCount >= 13) Then
-            mDataCount = CDbl(Me(2))
+            mDataCount = CDbl(MyBase.Fields(2))
             ' The count must fit in the fields that follow it. For example, with 15 fields there
             ' can be at most 12 values, in fields 3 to 14; otherwise the count becomes 0.
             If Not (mDataCount >= 0 AndAlso mDataCount <= Me.FieldCount - 3) Then
@@ -25,7 +25,7 @@ Public Class CirasTxPacketm1
             Dim i As Integer
             ' When the count is 0, both loops run from 0 to -1 and do nothing.
             For i = 0 To CInt(mDataCount - 1)
-                mDataField(i) = CInt(Me(3 + i))
+                mDataField(i) = CInt(MyBase.Fields(3 + i))
 
             Next   ' for i
             Dim sLog As String = String.Format("Rxed m1: fields={0}", mDataCount)

@@ -33,6 +33,10 @@ Public Class MainForm
         UpdateDisplays()
         Try
             SerialPort1.Open()
+            ' The instrument's set-up, then its parameter lines (B1..B8) and module versions.
+            SendSetupLines(gTransientSettings)
+            QueXmitCmd("B" & vbCr)
+            SerialPort1.Write("v")
         Catch ex As Exception
             QueStatus("Unable to open " & SerialPort1.PortName & ": " & ex.Message, 0)
         End Try
@@ -394,6 +398,7 @@ Public Class MainForm
         mGasRecords = 0
         If gRecordingMode = ERecordingMode.eRSPCURVE Then
             Dim lScript As New RspScriptData
+            lScript.GetDS().Clear()
             lScript.GetDS().ReadXml(Path.Combine("\Flash Disk\CIRAS3\Response", gResponseScriptFile))
             gScriptGasDT = lScript.GetDataDT()
             gScriptCfmDT = lScript.GetCfmDT()

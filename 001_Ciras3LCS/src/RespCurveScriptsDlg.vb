@@ -3,7 +3,8 @@ Imports System.IO
 ''' <summary>
 ''' Response-curve script editor, opened from RecordDlg's F5. Edits one RspScriptData (levels,
 ''' description and CFM rows) in three grids and saves it as an .xml file in the folder that
-''' RecordDlg lists and the response-curve recording reads.
+''' RecordDlg lists and the response-curve recording reads. Levels are added and removed with
+''' F4/F5, not through the grid's own new row, which Mono commits as a blank row on a click.
 ''' </summary>
 Public Class RespCurveScriptsDlg
 

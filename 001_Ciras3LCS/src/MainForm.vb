@@ -602,17 +602,17 @@ Public Class MainForm
 
     ''' <summary>
     ''' Shows the four measure-display variables or the twenty custom-display ones, as gDataView
-    ''' says, each with its name, gLiveData value and units.
+    ''' says, each with its name, gLiveData value and units (an unselected choice, -1, shows None).
     ''' </summary>
     Friend Sub UpdateDisplays()
         Dim lY() As Object = {gUVN_Y1, gUVN_Y2, gUVN_Y3, gUVN_Y4}
         Dim lD() As Object = {gUVN_D1, gUVN_D2, gUVN_D3, gUVN_D4, gUVN_D5, gUVN_D6, gUVN_D7, gUVN_D8, gUVN_D9, gUVN_D10, _
                               gUVN_D11, gUVN_D12, gUVN_D13, gUVN_D14, gUVN_D15, gUVN_D16, gUVN_D17, gUVN_D18, gUVN_D19, gUVN_D20}
         For i As Integer = 0 To 3
-            ShowVar(mMeasure(i), lY(i)(gTransientSettings.mGraphVarNI(i)))
+            ShowVar(mMeasure(i), lY(i)(Math.Max(gTransientSettings.mGraphVarNI(i), 0)))
         Next
         For i As Integer = 0 To 19
-            ShowVar(mCustom(i), lD(i)(gTransientSettings.mCustomVarNI(i)))
+            ShowVar(mCustom(i), lD(i)(Math.Max(gTransientSettings.mCustomVarNI(i), 0)))
         Next
         pnlCustom.Visible = (gDataView = EDisplayState.eViewCustom)
         pnlMeasure.Visible = Not pnlCustom.Visible
@@ -635,12 +635,12 @@ Public Class MainForm
         Dim lY() As Object = {gUVN_G1Y, gUVN_G2Y, gUVN_G3Y}
         For i As Integer = 0 To 2
             Dim lGD As CirasUserVarGraphData = gTransientSettings.mUserVarGD(i)
-            Dim lYVar As CirasUserVarNames = lY(i)(lGD.YIndex)
-            Dim lXVar As CirasUserVarNames = lX(i)(lGD.XIndex)
+            Dim lYVar As CirasUserVarNames = lY(i)(Math.Max(lGD.YIndex, 0))
+            Dim lXVar As CirasUserVarNames = lX(i)(Math.Max(lGD.XIndex, 0))
             With mGraphs(i)
                 .Title.Text = lYVar.ShortName & " (" & lYVar.Units & ")"
                 .YLeftAxisAutoScale = Not SetAxis(.YLeftAxis, lGD.YMin, lGD.YMax)
-                If lGD.XIndex = 0 Then
+                If lGD.XIndex <= 0 Then
                     .XAxis.LabelFormat = LabelFormat.Time
                     .XAxisAutoScale = False
                     .XAxis.MaxValue = aDT.Ticks

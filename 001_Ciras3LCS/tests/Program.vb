@@ -9,6 +9,7 @@ Friend Module Program
 
     Private mInstrument As SerialPort
     Private mCable As Process
+    Private ReadOnly mEnd As String = "/tmp/ttyTest" & Process.GetCurrentProcess().Id
 
     Friend Function Started() As MainForm
         If gMainForm Is Nothing Then
@@ -32,18 +33,18 @@ Friend Module Program
 
     Friend Function Instrument() As SerialPort
         If mInstrument Is Nothing Then
-            File.Delete("/tmp/ttyTestA")
-            File.Delete("/tmp/ttyTestB")
-            mCable = Process.Start("socat", "pty,raw,echo=0,link=/tmp/ttyTestA pty,raw,echo=0,link=/tmp/ttyTestB")
-            While Not (File.Exists("/tmp/ttyTestA") AndAlso File.Exists("/tmp/ttyTestB"))
+            File.Delete(mEnd & "A")
+            File.Delete(mEnd & "B")
+            mCable = Process.Start("socat", "pty,raw,echo=0,link=" & mEnd & "A pty,raw,echo=0,link=" & mEnd & "B")
+            While Not (File.Exists(mEnd & "A") AndAlso File.Exists(mEnd & "B"))
                 Threading.Thread.Sleep(50)
             End While
-            mInstrument = New SerialPort("/tmp/ttyTestB", 57600) With {.ReadTimeout = 3000, .NewLine = vbCr}
+            mInstrument = New SerialPort(mEnd & "B", 57600) With {.ReadTimeout = 3000, .NewLine = vbCr}
             mInstrument.Open()
         End If
-        If Started().SerialPort1.PortName <> "/tmp/ttyTestA" Then
+        If Started().SerialPort1.PortName <> mEnd & "A" Then
             gMainForm.SerialPort1.Close()
-            gMainForm.SerialPort1.PortName = "/tmp/ttyTestA"
+            gMainForm.SerialPort1.PortName = mEnd & "A"
             gMainForm.SerialPort1.Open()
         End If
         mInstrument.DiscardInBuffer()

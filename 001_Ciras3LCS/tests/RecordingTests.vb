@@ -1,0 +1,90 @@
+Imports System.Xml
+
+''' <summary>
+''' Recordings as the main window runs them: timed records of the M lines into a data file that
+''' ViewSavedDlg loads, and a response curve stepping through its script's levels.
+''' </summary>
+<Collection("Program")>
+Public Class RecordingTests
+
+    Private Const kFolder As String = "\Flash Disk\Ciras3\Data\"
+
+    ' Runs the message loop (TimerEvent ticks, background loads) until aDone or ten seconds.
+    Private Shared Sub PumpUntil(ByVal aDone As Func(Of Boolean))
+        Dim lEnd As DateTime = Now.AddSeconds(10)
+        While Not aDone() AndAlso Now < lEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(aDone())
+    End Sub
+
+    ' Each time the event timer asks for a record, the next M line arrives with that CO2r.
+    Private Shared Sub FeedRecords(ByVal ParamArray aCO2r() As String)
+        For Each lCO2r As String In aCO2r
+            PumpUntil(Function() gSaveNextM)
+            gMainForm.DispatchLine(New TaggedString(ParsingTests.MLine(lCO2r, "00000", "120", "00000", "0000", "0000", "00")))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TimedRecordingGivesAFileThatViewSavedDlgLoads()
+        Program.Started()
+        gRecordingMode = ERecordingMode.eALL
+        gDataFilePath = kFolder
+        gDataFileName = "ZZ_timed.xml"
+        gMainForm.StartRecording()
+        FeedRecords("03901", "03955", "04012")
+        gMainForm.StopRecording()
+
+        Assert.False(gRecording)
+        Dim lDoc As New XmlDocument
+        lDoc.Load(kFolder & gDataFileName)
+        Assert.Equal(3, lDoc.SelectNodes("/PelreZoCiras3/Ciras3DataRecord[@RecType='M']").Count)
+
+        Dim lView As New ViewSavedDlg
+        lView.Show()
+        PumpUntil(Function() TypeOf lView.mDataGrid1.DataSource Is DataTable)
+        Dim lTable As DataTable = CType(lView.mDataGrid1.DataSource, DataTable)
+        Assert.Equal({"390.10", "395.50", "401.20"}, lTable.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CO2r"))).ToArray())
+        lView.Close()
+        File.Delete(kFolder & gDataFileName)
+    End Sub
+
+    <Fact>
+    Public Sub ResponseCurveSendsEachLevelAndSavesItsRecords()
+        Dim lInstrument As IO.Ports.SerialPort = Program.Instrument()
+        Dim lScript As New RspScriptData
+        lScript.GetDataDT().Rows.Add("1", "0", "2", "0", "600", "80", "25", "1000", "38-37-25-0")
+        lScript.GetDataDT().Rows.Add("2", "0", "1", "0", "200", "80", "25", "500", "38-37-25-0")
+        lScript.GetDS().WriteXml("\Flash Disk\CIRAS3\Response\ZZ_two.xml")
+        gTransientSettings.CO2ReferenceMode = CirasLcsSettings.kCR0
+        gRecordingMode = ERecordingMode.eRSPCURVE
+        gResponseScriptFile = "ZZ_two.xml"
+        gDataFilePath = kFolder
+        gDataFileName = "ZZ_curve.xml"
+
+        gMainForm.StartRecording()
+        Assert.Equal(0, gCurrentResponseLevel)
+        FeedRecords("06001", "06002")
+        Assert.Equal(1, gCurrentResponseLevel)
+        FeedRecords("02001")
+        Assert.False(gRecording)
+
+        Dim lS4 As New List(Of String)
+        Try
+            Do
+                Dim lLine As String = lInstrument.ReadLine()
+                If lLine.StartsWith("S4") Then lS4.Add(lLine.Split(","c)(3))
+            Loop
+        Catch ex As TimeoutException
+        End Try
+        Assert.Equal({"600.0", "200.0"}, lS4.ToArray())
+        Dim lDoc As New XmlDocument
+        lDoc.Load(kFolder & gDataFileName)
+        Assert.Equal(3, lDoc.SelectNodes("/PelreZoCiras3/Ciras3DataRecord").Count)
+        File.Delete(kFolder & gDataFileName)
+        File.Delete("\Flash Disk\CIRAS3\Response\ZZ_two.xml")
+    End Sub
+
+End Class

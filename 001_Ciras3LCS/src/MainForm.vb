@@ -408,13 +408,19 @@ Public Class MainForm
             gSecondsTillNextEvent = mIntervals(gRecordingMode)
         End If
         TimerEvent.Enabled = gRecordingMode <> ERecordingMode.eKEYPRESSONLY
-        StartCfm(Globals.ECfmPhase.eInitialCfm, gPersistantSettings.CfmInitialCalc, gPersistantSettings.CfmDarkPeriod)
+        gCfmStage = Globals.ECfmPhase.eInitialCfm
+        gCfmRepeatCount = 0
+        StartCfm(Globals.ECfmPhase.eInitialCfm, mInitialCmds, gPersistantSettings.CfmInitialCalc, gPersistantSettings.CfmDarkPeriod)
         QueStatus("Recording to " & gDataFileName, 1)
     End Sub
 
+    ''' <summary>
+    ''' Stops a recording; with a terminal CFM measurement the file closes once its answer is saved.
+    ''' </summary>
     Friend Sub StopRecording()
         TimerEvent.Enabled = False
-        StartCfm(Globals.ECfmPhase.eTermCfm, gPersistantSettings.CfmTerminalCalc, gPersistantSettings.CfmTerminalDarkPeriod)
+        If gRecording AndAlso gCfmStage <> Globals.ECfmPhase.eTermCfm AndAlso _
+            StartCfm(Globals.ECfmPhase.eTermCfm, mTerminalCmds, gPersistantSettings.CfmTerminalCalc, gPersistantSettings.CfmTerminalDarkPeriod) Then Return
         XmlFile.CloseDataFileAscii()
         gCurrentResponseLevel = -1
         QueStatus("Recording stopped.", 1)
@@ -454,7 +460,7 @@ Public Class MainForm
             Case ETimerMode.eCfmTO
                 If gRecording Then XmlFile.AppendCfmErrorAscii()
                 QueStatus("No answer from the CFM.", 0)
-                ResumePhoto()
+                EndCfm()
             Case Else
                 If Not gRecording Then
                     TimerEvent.Enabled = False
@@ -486,41 +492,52 @@ Public Class MainForm
             gCurrentResponseRecord += 1
             If gCurrentResponseRecord >= Val(gScriptGasDT.Rows(gCurrentResponseLevel)("Records")) Then NextResponseLevel()
         End If
-        If gRecording AndAlso gPersistantSettings.CfmNthGasRecordCount > 0 AndAlso mGasRecords >= gPersistantSettings.CfmNthGasRecordCount _
-            AndAlso gCfmRepeatCount < gPersistantSettings.CfmTotalRepeatRecords Then
-            gCfmRepeatCount += 1
-            StartCfm(Globals.ECfmPhase.eRepeatCfm, gPersistantSettings.CfmRepeatedCalc, 0)
-        End If
+        If gRecording AndAlso mGasRecords >= gPersistantSettings.CfmNthGasRecordCount AndAlso gCfmRepeatCount < gPersistantSettings.CfmTotalRepeatRecords _
+            AndAlso StartCfm(Globals.ECfmPhase.eRepeatCfm, mRepeatedCmds, gPersistantSettings.CfmRepeatedCalc, 0) Then gCfmRepeatCount += 1
     End Sub
 
 #End Region
 
 #Region "Chlorophyll fluorescence"
 
-    ' The J4 command for each calculation choice (SetCFMDlg's lists: PSII-SP, PSII-MP, Fv/Fm).
-    Private ReadOnly mCfmCommands() As Integer = {10, 5, 3}
+    ' The J4 command for each choice in SetCFMDlg's lists: 0 is Fv/Fm after the dark period (J3),
+    ' -1 none. Initial: PSII-SP, PSII-MP, Fv/Fm; repeated: none, PSII-SP, PSII-MP, Fs; terminal:
+    ' none, Fo', Fv/Fm.
+    Private ReadOnly mInitialCmds() As Integer = {10, 5, 0}
+    Private ReadOnly mRepeatedCmds() As Integer = {-1, 10, 5, 12}
+    Private ReadOnly mTerminalCmds() As Integer = {-1, 14, 0}
 
     ''' <summary>
     ''' Starts a CFM measurement while recording with a CFM accessory: Fv/Fm waits its dark period
     ''' first (TimerEvent in eDark), the others are sent at once and wait for their m lines (eCfmTO).
+    ''' Returns whether one was started.
     ''' </summary>
-    Private Sub StartCfm(ByVal aStage As Globals.ECfmPhase, ByVal aCalc As Integer, ByVal aDarkSeconds As Double)
-        If Not IsCfm(gPersistantSettings.AccessoryId) OrElse aCalc < 0 OrElse aCalc > 2 Then Return
+    Private Function StartCfm(ByVal aStage As Globals.ECfmPhase, ByVal aCmds() As Integer, ByVal aCalc As Integer, ByVal aDarkSeconds As Double) As Boolean
+        If Not IsCfm(gPersistantSettings.AccessoryId) OrElse aCalc < 0 OrElse aCalc >= aCmds.Length OrElse aCmds(aCalc) < 0 Then Return False
         gCfmStage = aStage
         mGasRecords = 0
-        If aStage = Globals.ECfmPhase.eInitialCfm Then gCfmRepeatCount = 0
-        If aCalc = 2 Then
+        If aCmds(aCalc) = 0 Then
             gDarkPeriodWaited = 0
             gSecondsTillNextEvent = CLng(aDarkSeconds)
             QueXmitCmd(gTransientSettings.BuildJ3Line(1))
         Else
-            QueXmitCmd(gTransientSettings.BuildJ4Line(mCfmCommands(aCalc)))
+            QueXmitCmd(gTransientSettings.BuildJ4Line(aCmds(aCalc)))
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' After a CFM measurement's answer or time-out: the terminal one ends the recording, the others
+    ''' return to the recording interval.
+    ''' </summary>
+    Private Sub EndCfm()
+        If gRecording AndAlso gCfmStage = Globals.ECfmPhase.eTermCfm Then
+            StopRecording()
+        Else
+            ResumePhoto()
         End If
     End Sub
 
-    ''' <summary>
-    ''' Back to the recording interval after a CFM measurement or its time-out.
-    ''' </summary>
     Private Sub ResumePhoto()
         gTimerMode = ETimerMode.ePhoto
         gSecondsTillNextEvent = If(gRecording AndAlso gRecordingMode < ERecordingMode.eKEYPRESSONLY, mIntervals(gRecordingMode), 0)
@@ -532,6 +549,7 @@ Public Class MainForm
         Select Case aText.Substring(1, 1)
             Case "1"
                 Dim lM1 As New CirasTxPacketm1(aText, aDT)
+                gCfmRawQ.Clear()
                 For i As Integer = 0 To CInt(lM1.DataCount) - 1
                     gCfmRawQ.Enqueue(lM1.DataField(i))
                 Next
@@ -580,7 +598,7 @@ Public Class MainForm
             Case "2", "3", "4", "5", "8", "9"
                 gCfmCalcedTS = aDT
                 If gRecording AndAlso gPersistantSettings.SaveCalcCfm Then XmlFile.AppendDataRecordAscii(New CirasRecordData("m" & lPac(1), aDT))
-                If gTimerMode = ETimerMode.eCfmTO Then ResumePhoto()
+                If gTimerMode = ETimerMode.eCfmTO Then EndCfm()
                 UpdateDisplays()
         End Select
         Return lPac

@@ -1,8 +1,11 @@
 #!/usr/bin/env bash
 # Lays out the stand-ins for the device's drives: "/Flash Disk" for its flash disk and "/USB Storage" for its USB drive
 # (under MONO_IOMAP=all the code's "\Flash Disk\..." paths map there). The code spells the same folder "Ciras3" and
-# "CIRAS3", so CIRAS3 is a link to Ciras3.
+# "CIRAS3", so CIRAS3 is a link to Ciras3 (files a run left in a real CIRAS3 folder are moved into Ciras3 first).
 for d in "/Flash Disk" "/USB Storage"; do
   mkdir -p "$d/Ciras3/Data" "$d/Ciras3/Settings" "$d/Ciras3/Response" "$d/Ciras3/Firmware"
+  if [ -d "$d/CIRAS3" ] && [ ! -L "$d/CIRAS3" ]; then
+    cp -rn "$d/CIRAS3/." "$d/Ciras3/" && rm -rf "$d/CIRAS3"
+  fi
   [ -e "$d/CIRAS3" ] || ln -s Ciras3 "$d/CIRAS3"
 done

@@ -9,3 +9,5 @@ for d in "/Flash Disk" "/USB Storage"; do
   fi
   [ -e "$d/CIRAS3" ] || ln -s Ciras3 "$d/CIRAS3"
 done
+# The settings files shipped with the program (an application per file in SettingsDlg), where missing.
+cp -n "$(dirname "$0")/../001_Ciras3LCS/src/Settings/"*.xml "/Flash Disk/Ciras3/Settings/"

@@ -331,6 +331,7 @@ Public Class FWUpgradeDlg
 
     Private Sub FWUpgradeDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mLoading = True
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short, which hides pbUpgrade
 
         SetupDetectedLV()
         SetupAvailableLV()

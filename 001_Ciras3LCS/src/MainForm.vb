@@ -512,13 +512,13 @@ Public Class MainForm
     ''' first (TimerEvent in eDark), the others are sent at once and wait for their m lines (eCfmTO).
     ''' Returns whether one was started.
     ''' </summary>
-    Private Function StartCfm(ByVal aStage As Globals.ECfmPhase, ByVal aCmds() As Integer, ByVal aCalc As Integer, ByVal aDarkSeconds As Double) As Boolean
+    Private Function StartCfm(ByVal aStage As Globals.ECfmPhase, ByVal aCmds() As Integer, ByVal aCalc As Integer, ByVal aDarkMinutes As Double) As Boolean
         If Not IsCfm(gPersistantSettings.AccessoryId) OrElse aCalc < 0 OrElse aCalc >= aCmds.Length OrElse aCmds(aCalc) < 0 Then Return False
         gCfmStage = aStage
         mGasRecords = 0
         If aCmds(aCalc) = 0 Then
             gDarkPeriodWaited = 0
-            gSecondsTillNextEvent = CLng(aDarkSeconds)
+            gSecondsTillNextEvent = CLng(aDarkMinutes * 60)
             QueXmitCmd(gTransientSettings.BuildJ3Line(1))
         Else
             QueXmitCmd(gTransientSettings.BuildJ4Line(aCmds(aCalc)))
@@ -641,6 +641,7 @@ Public Class MainForm
         aLabel.VarUnitsText = aVar.Units
         aLabel.VarValueText = gLiveData(aVar.Id, 0).ToString("F" & aVar.DecimalPlaces)
         aLabel.MidgroundColor = aVar.Color
+        aLabel.BackColor = aVar.Color
         aLabel.VarValueFColor = aVar.TextColor
     End Sub
 

@@ -97,6 +97,9 @@ Partial Class MainForm
             mGraphs(i) = New Mooseworks.Trend.TrendGraph
             mGraphs(i).Size = New System.Drawing.Size(214, 175)
             mGraphs(i).BufferSize = 1800
+            mGraphs(i).Title = New Mooseworks.Trend.Title(True, "", New System.Drawing.Font("Verdana", 8.0!), System.Drawing.Color.Black)
+            mGraphs(i).XAxis.MajorDivisions = 2
+            mGraphs(i).YLeftAxis.Decimals = 1
             mGraphs(i).Plots = New Mooseworks.Trend.Plot() {New Mooseworks.Trend.Plot(System.Drawing.Color.Red, True, Mooseworks.Trend.PlotType.Line, "", 0, Mooseworks.Trend.Symbol.None, Nothing, 1, 0.0R, 10.0R, System.Drawing.Color.Red, System.Drawing.Color.Red, False, False)}
             Me.pnlGraphs.Controls.Add(mGraphs(i))
         Next

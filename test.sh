@@ -8,10 +8,10 @@ bash stubs/layout.sh
 gcc -shared -fPIC -o stubs/ptyshim.so stubs/ptyshim.c -ldl || exit 1
 dotnet build -nologo -v q stubs/InstrumentStandIn/InstrumentStandIn.vbproj || exit 1
 dotnet build -nologo -v q 002_VelreNoWindowsForms/example/VellabexLabelExample.csproj || exit 1
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 passed=0; failed=0
 for proj in 001_Ciras3LCS/tests/Ciras3LCS.Tests.vbproj 002_VelreNoWindowsForms/tests/VelreNoWindowsForms.Tests.csproj; do
   dotnet build -nologo -v q "$proj" || { failed=$((failed + 1)); continue; }
+  runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
   dll=$(dirname "$proj")/bin/Debug/net48/$(basename "${proj%.*}").dll
   out=$(cd "$(dirname "$dll")" && MONO_IOMAP=all LD_PRELOAD="$root/stubs/ptyshim.so" timeout 900 \
         xvfb-run -a mono "$runner" "$(basename "$dll")" 2>&1)

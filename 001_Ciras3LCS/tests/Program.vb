@@ -2,8 +2,9 @@ Imports System.IO.Ports
 
 ''' <summary>
 ''' The program's main window, started as the program starts it (the splash screen is closed as soon
-''' as it waits for a key) with the shipped .config and no settings file yet, and a pseudo-terminal pair standing for the cable: SerialPort1 opens one
-''' end and the tests read and write the other.
+''' as it waits for a key) with the shipped .config (its port the tests' cable) and no settings file
+''' yet, and a pseudo-terminal pair standing for the cable: SerialPort1 opens one end and the tests
+''' read and write the other.
 ''' </summary>
 Friend Module Program
 
@@ -13,8 +14,8 @@ Friend Module Program
 
     Friend Function Started() As MainForm
         If gMainForm Is Nothing Then
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "App.config"),
-                      New Uri(GetType(MainForm).Assembly.CodeBase).LocalPath & ".config", True)
+            File.WriteAllText(New Uri(GetType(MainForm).Assembly.CodeBase).LocalPath & ".config",
+                              File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "App.config")).Replace("/tmp/ttyInstrument", mEnd & "A"))
             File.Delete("\Flash Disk\Ciras3\Settings\Analyzer Only.xml")
             Dim lForm As New MainForm
             AddHandler Application.Idle, AddressOf CloseSplash

@@ -11,7 +11,8 @@ dotnet build -nologo -v q 002_VelreNoWindowsForms/example/VellabexLabelExample.c
 passed=0; failed=0
 for proj in 001_Ciras3LCS/tests/Ciras3LCS.Tests.vbproj 002_VelreNoWindowsForms/tests/VelreNoWindowsForms.Tests.csproj; do
   dotnet build -nologo -v q "$proj" || { failed=$((failed + 1)); continue; }
-  runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
+  packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+  runner=${packages%/}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
   dll=$(dirname "$proj")/bin/Debug/net48/$(basename "${proj%.*}").dll
   out=$(cd "$(dirname "$dll")" && MONO_IOMAP=all LD_PRELOAD="$root/stubs/ptyshim.so" timeout 900 \
         xvfb-run -a mono "$runner" "$(basename "$dll")" 2>&1)

@@ -53,7 +53,7 @@ Public Class MainForm
         gAppExitting = True
         mSerialDataRx.ThreadStop = True
         TimerEvent.Enabled = False
-        If gRecording Then StopRecording()
+        If gRecording Then XmlFile.CloseDataFileAscii()
         SerialPort1.Close()
         ConfigurationSettings.WriteAppSettings()
         gswDebugLog.Close()
@@ -176,7 +176,7 @@ Public Class MainForm
             Case "D" : gDPac.RaiseRx(lPac)
             Case "@" : gMaxCPac.RaiseRx(lPac)
             Case "F" : SendSetupLines(gTransientSettings)
-            Case "R" : If gRecording AndAlso gRecordingMode = ERecordingMode.eKEYPRESSONLY Then gSaveNextM = True
+            Case "R" : RecordKey()
             Case "G"
                 If gCheckCalDlg IsNot Nothing Then
                     gCheckCalDlg.UpdateGraph(CDbl(lPac(1)), CDbl(lPac(2)), CDbl(lPac(3)), CDbl(lPac(4)), CDbl(lPac(5)), CDbl(lPac(6)))

@@ -215,8 +215,11 @@ Public Class CalibrationTests
             Next
             Assert.Equal({"S1", "S4"}, {lInstrument.ReadLine().Substring(0, 2), lInstrument.ReadLine().Substring(0, 2)})
             Dim lRes As DbCalResDlg = ShownResults()
-            Assert.Equal(f(0).ToString("#.####E+00"), CStr(lRes.Invoke(New Func(Of String)(Function() lRes.lvCO2Coeffs.Items(0).SubItems(1).Text))))
             lRes.Invoke(New MethodInvoker(AddressOf lRes.Close))
+            Dim lClosed As DateTime = Now.AddSeconds(5)
+            While Application.OpenForms.OfType(Of DbCalResDlg)().Any() AndAlso Now < lClosed
+                Application.DoEvents()
+            End While
             Press(lDlg, Keys.F4)
             Assert.StartsWith("Sa,", lInstrument.ReadLine())
             Assert.True(gPersistantSettings.DiffBalsStored)

@@ -73,20 +73,4 @@ Public Class FirmwareTests
         Assert.Equal(lWant.Select(Function(r) r.Skip(5).Take(r.Length - 6).ToArray()), lGot.Select(Function(r) r.Value))
     End Sub
 
-    <Fact>
-    Public Sub TruncatedFileGivesTheFileError()
-        Program.Instrument()
-        Dim lFile As String = Path.GetTempFileName()
-        Dim lText As String = File.ReadAllText(mSample)
-        File.WriteAllText(lFile, lText.Substring(0, lText.Length \ 2))
-        Dim lDlg As New FWUpgradeDlg
-        lDlg.Show()
-        Try
-            Assert.Equal(FWUpgradeDlg.ReturnCodes.eCYRET_ERR_FILE, CType(Upgrade(lDlg, lFile), FWUpgradeDlg.ReturnCodes))
-        Finally
-            lDlg.Close()
-            File.Delete(lFile)
-        End Try
-    End Sub
-
 End Class

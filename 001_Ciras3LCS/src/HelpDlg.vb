@@ -267,11 +267,11 @@ Public Class HelpDlg
         End If
     End Sub
     ''' <summary>
-    ''' The form previews every key (KeyPreview) and handles it, so function keys work once whichever
-    ''' control has focus.
+    ''' The form previews every key (KeyPreview) and handles the function keys, so they work once whichever
+    ''' control has focus; the other keys go on to the log list.
     ''' </summary>
     Private Sub btnF1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        e.Handled = True
+        e.Handled = e.KeyData >= Keys.F1 AndAlso e.KeyData <= Keys.F8
         AllKeyDown(e.KeyData)
     End Sub
     Private Sub lbLog_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lbLog.KeyDown

@@ -87,6 +87,10 @@ Partial Class MainForm
         Next
         For i As Integer = 0 To 19
             mCustom(i) = MakeDisplay(pnlCustom, 127, 70)
+            ' Name and units 20 px high, so that the value has the 30 px between them.
+            For Each lPart As System.Windows.Forms.Control In mCustom(i).Controls
+                If lPart.Dock <> System.Windows.Forms.DockStyle.Fill Then lPart.Height = 20
+            Next
         Next
         '
         'pnlGraphs: the live graphs

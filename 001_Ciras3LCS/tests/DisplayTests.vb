@@ -16,6 +16,24 @@ Public Class DisplayTests
     End Sub
 
     <Fact>
+    Public Sub CustomDisplayCellShowsItsValue()
+        Dim lForm As MainForm = Program.Started()
+        gTransientSettings.mCustomVarNI(0) = EVars.e_CO2r
+        gDataView = EDisplayState.eViewCustom
+        Try
+            lForm.DispatchLine(New TaggedString(ParsingTests.MLine("03905", "00125", "137", "00250", "0800", "1200", "00")))
+            Dim lCell As VelreNo.Windows.Forms.VellabexLabel = lForm.pnlCustom.Controls.OfType(Of VelreNo.Windows.Forms.VellabexLabel)()(0)
+            Dim lValue As Label = lCell.Controls.OfType(Of Label)().Single(Function(l) l.Dock = DockStyle.Fill)
+            Assert.Equal("390.5", lValue.Text)
+            Assert.True(lForm.pnlCustom.Visible)
+            Assert.True(lValue.Height >= lValue.Font.Height)
+        Finally
+            gDataView = EDisplayState.eViewMeasureDisplay
+            lForm.UpdateDisplays()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ResetGraphsXEmptiesTheGraphs()
         Dim lForm As MainForm = Program.Started()
         lForm.DispatchLine(New TaggedString(ParsingTests.MLine("03905", "00125", "137", "00250", "0800", "1200", "00")))

@@ -89,11 +89,11 @@ Partial Public Class SettingsDlg
                 Dim aOKDlg As New OKDlg(lMessageString, "CIRAS-3 Warning")
                 aOKDlg.ShowDialog()
             End If
-            ' The match is an exact, case-sensitive path comparison. If no listed file matches,
-            ' the selection and Description are left as they were.
+            ' The match is an exact, case-sensitive comparison of the full paths. If no listed file
+            ' matches, the selection and Description are left as they were.
             For lDx As Integer = 0 To mSetInfoList.Count - 1
                 Dim lDescFileInfo As DescFileInfo = mSetInfoList.Item(lDx)
-                If lDescFileInfo.Location = mSettings.SettingsFilePath Then
+                If IO.Path.GetFullPath(lDescFileInfo.Location) = IO.Path.GetFullPath(mSettings.SettingsFilePath) Then
                     cbApplication.SelectedIndex = lDx
                     ' Description follows the selected file's name, so it stays in step with the
                     ' entry shown in cbApplication.

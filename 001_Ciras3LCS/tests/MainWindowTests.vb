@@ -16,6 +16,10 @@ Public Class MainWindowTests
         Assert.Equal(CirasLcsSettings.EAccId.eAO, gPersistantSettings.AccessoryId)
         Assert.Equal(gPersistantSettings.CO2FixedRefValue.ToString("F1"), lForm.Label9.Text)
         Assert.Equal(gPersistantSettings.FlowRateCuvette.ToString("F0"), lForm.FlowCuvSetI.Text)
+        Dim lSettingsDlg As New SettingsDlg With {.Settings = gPersistantSettings.Clone}
+        lSettingsDlg.Show()
+        Assert.Equal("Analyzer Only", lSettingsDlg.cbApplication.Text)
+        lSettingsDlg.Close()
     End Sub
 
     <Fact>

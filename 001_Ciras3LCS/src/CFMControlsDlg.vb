@@ -30,6 +30,7 @@ Public Class CFMControlsDlg
     ''' the title, and that order must be kept.
     ''' </summary>
     Private Sub CFMControlDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         Label16.Text = "Leaf abs. factor  α"
         Label17.Text = "PSII abs. fraction  β"
         Modified = False

@@ -45,6 +45,7 @@ Public Class CheckCalDlg
     End Sub
 
     Private Sub CheckCalDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         ' start the cycle
         gMainForm.SerialPort1.Write("G")
         DebugLogWriteLine("starting cal check (G)", ETrace.eShowErrors)

@@ -8,6 +8,7 @@ Partial Public Class ControlDlg
 #Region " Form Load "
 
     Private Sub ControlDlg_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         ' All pages are removed first so the dialog shows only the single page that matches the
         ' attached accessory.
         tcControls.TabPages.Clear()

@@ -14,6 +14,7 @@ Public Class LEDcalibrationDlg
         RemoveHandler gMPac.CPacketRxed, AddressOf MPacReceived
     End Sub
     Private Sub LEDcalibrationDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         AddHandler gMPac.CPacketRxed, AddressOf MPacReceived
         btnF1.Enabled = True
         btnF2.Enabled = True

@@ -23,6 +23,7 @@ Public Class MaxcalibrationDlg
     End Sub
 
     Private Sub MaxcalibrationDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
 
         AddHandler gMPac.CPacketRxed, AddressOf MPacReceived          'Receive Packet from LICOR M pkt
         AddHandler gEPac.CPacketRxed, AddressOf EPacReceived          'Receive Packet from LICOR E pkt

@@ -18,6 +18,7 @@ Public Class MidcalibrationDlg
     End Sub
 
     Private Sub MidcalibrationDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
 
         AddHandler gCPac.CPacketRxed, AddressOf Me.CPacReceived
 

@@ -36,6 +36,7 @@ Public Class PARcalibrationDlg
     End Sub
 
     Private Sub PARcalibrationDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         AddHandler gMPac.CPacketRxed, AddressOf MPacReceived
         AddHandler gkPac.CPacketRxed, AddressOf kPacReceived
         btnF1.Enabled = True

@@ -31,6 +31,7 @@ Public Class RecalibrationDlg
     End Sub
 
     Private Sub RecalibrationDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         AddHandler gCPac.CPacketRxed, AddressOf Me.CPacReceived
         btnF1.Enabled = True
         btnF2.Enabled = True

@@ -23,6 +23,7 @@ Public Class RecordDlg
     End Sub
 
     Private Sub RecordDlg_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         Dim lDirName As String = ""
         Dim lFile As String
         Dim lAllFiles() As String = Nothing

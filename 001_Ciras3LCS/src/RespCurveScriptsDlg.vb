@@ -24,6 +24,10 @@ Public Class RespCurveScriptsDlg
         NewScript()
     End Sub
 
+    Private Sub RespCurveScriptsDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
+    End Sub
+
     Private Sub ListScripts()
         cbScript.Items.Clear()
         If Directory.Exists(mScriptFolder) Then

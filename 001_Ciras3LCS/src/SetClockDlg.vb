@@ -7,6 +7,10 @@ Public Class SetClockDlg
     ''' even if the value is set back.
     ''' </summary>
     Public mModified As Boolean = False
+
+    Private Sub SetClockDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
+    End Sub
     ''' <summary>
     ''' Returns True for F1 to F8, including keys that do nothing, and False for any other key.
     ''' KeyData carries modifiers, so Shift+F1 is not treated as F1.

@@ -53,6 +53,7 @@ Public Class SetCustomVarsDlg
 
     End Sub 'New
     Private Sub SetCustomVarsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         '=========================================================================================================================
         ' The Form Load method configures all component internal to the form
         '

@@ -37,6 +37,7 @@ Public Class SetGraphDlg
     End Sub
 
     Private Sub SetGraphDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
 
         ' Each combo box is bound to its own list. A stored index has to be valid for that list or
         ' setting SelectedIndex will throw.

@@ -14,6 +14,7 @@ Partial Public Class SettingsDlg
     ''' Settings must be assigned before the form loads, since every step here reads mSettings.
     ''' </summary>
     Private Sub TabSettingsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         mSetInfoList = New ArrayList()
         cbConfiguration.Items.Clear()
         ' btn7 is shown only for the first accessory list, and btn5 for the first and second

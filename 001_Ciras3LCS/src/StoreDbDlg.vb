@@ -77,6 +77,7 @@ Public Class StoreDbDlg
     End Sub
 
     Private Sub StoreDbDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         ' User new global Serial-Line reciever routines.
         AddHandler gMPac.CPacketRxed, AddressOf MPacReceived
         AddHandler gkPac.CPacketRxed, AddressOf kPacReceived

@@ -8,6 +8,7 @@ Public Class TransferFileDialog
     ''' The title follows mCurrentFileType, which the constructor sets before Load runs.
     ''' </summary>
     Private Sub TransferFileDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
 
         ' -- For file type, label and browse default path
         Select Case mCurrentFileType

@@ -6,6 +6,10 @@ Public Class TxtInputDlg
         tbInput.Text = aText
     End Sub
 
+    Private Sub TxtInputDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
+    End Sub
+
     ''' <summary>
     ''' F1 cancels and leaves gCommentValue as it was; F2 accepts and stores the text in it.
     ''' </summary>

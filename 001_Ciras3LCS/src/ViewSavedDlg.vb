@@ -45,6 +45,7 @@ Public Class ViewSavedDlg
     End Sub
 
     Private Sub ReLoadDataDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         Dim dataFolder As String = ""
         Dim fileList() As String = Nothing
 

@@ -216,8 +216,9 @@ Public Class MainForm
 
     ''' <summary>
     ''' The named M columns: CO2r (slot 7, tenths), CO2a-CO2r (slot 8, sign flag then tenths),
-    ''' H2Or (slot 10, tenths), H2Oa-H2Or (slot 11, sign flag then hundredths), and PAR external and
-    ''' internal (slots 15 and 16, whole units).
+    ''' H2Or (slot 10, tenths), H2Oa-H2Or (slot 11, sign flag then hundredths), PAR external and
+    ''' internal (slots 15 and 16, whole units), pressure, cuvette flow and RH (slots 4 to 6) and the
+    ''' cuvette, leaf and ambient temperatures (slots 12 to 14, tenths).
     ''' </summary>
     Private Sub ReadM(ByVal aPac As CirasTxPacket)
         gLiveData(EVars.e_CO2r, 0) = Val(aPac(7)) / 10
@@ -228,6 +229,12 @@ Public Class MainForm
         gLiveData(EVars.e_H2Oa, 0) = gLiveData(EVars.e_H2Or, 0) + gLiveData(EVars.e_H2Od, 0)
         gLiveData(EVars.e_PARe, 0) = Val(aPac(15))
         gLiveData(EVars.e_PARi, 0) = Val(aPac(CirasTxPacket.EFields.eParF))
+        gLiveData(EVars.e_AtPr, 0) = Val(aPac(4))
+        gLiveData(EVars.e_FlowCuv, 0) = Val(aPac(5))
+        gLiveData(EVars.e_RH, 0) = Val(aPac(6))
+        gLiveData(EVars.e_TpCuv, 0) = Val(aPac(12)) / 10
+        gLiveData(EVars.e_TpLeaf, 0) = Val(aPac(13)) / 10
+        gLiveData(EVars.e_TpAmb, 0) = Val(aPac(14)) / 10
         UpdateDisplays()
         AddGraphPoints(aPac.RxDT)
     End Sub

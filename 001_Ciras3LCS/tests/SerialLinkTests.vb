@@ -44,6 +44,7 @@ Public Class SerialLinkTests
         Assert.Equal(12.3, gLiveData(EVars.e_H2Or, 0), 3)
         Assert.Equal(14.8, gLiveData(EVars.e_H2Oa, 0), 3)
         Assert.Equal(1200, gLiveData(EVars.e_PARi, 0))
+        Assert.Equal(1000, gLiveData(EVars.e_AtPr, 0))
 
         lForm.DispatchLine(New TaggedString("v,1.5,101,2.1,102,3.2,103,4.3,104,5.4,105"))
         lForm.DispatchLine(New TaggedString("B5,0,0,2000,75,25,5,350,12"))

@@ -116,6 +116,10 @@ Public Class MainForm
         QueXmitCmd(aSettings.BuildS3Line)
         QueXmitCmd(aSettings.BuildS9Line)
         QueXmitCmd(aSettings.BuildS4Line)
+        SendCfmLines(aSettings)
+    End Sub
+
+    Private Sub SendCfmLines(ByVal aSettings As CirasLcsSettings)
         If IsCfm(aSettings.AccessoryId) Then
             QueXmitCmd(aSettings.BuildJ1Line)
             QueXmitCmd(aSettings.BuildJ2Line)
@@ -403,12 +407,16 @@ Public Class MainForm
         gEventTimerUserPaused = False
         gTimerMode = ETimerMode.ePhoto
         mGasRecords = 0
+        gFvFmValid = False : gFoPValid = False : gPSIIValid = False : gFsValid = False
         If gRecordingMode = ERecordingMode.eRSPCURVE Then
             Dim lScript As New RspScriptData
             lScript.GetDS().Clear()
             lScript.GetDS().ReadXml(Path.Combine("\Flash Disk\CIRAS3\Response", gResponseScriptFile))
             gScriptGasDT = lScript.GetDataDT()
             gScriptCfmDT = lScript.GetCfmDT()
+            ' The script's CFM rows hold until the curve ends (StopRecording reads the file again).
+            gPersistantSettings.SetCfmResponse()
+            SendCfmLines(gPersistantSettings)
             gCurrentResponseLevel = -1
             NextResponseLevel()
         ElseIf gRecordingMode <> ERecordingMode.eKEYPRESSONLY Then
@@ -429,6 +437,10 @@ Public Class MainForm
         If gRecording AndAlso gCfmStage <> Globals.ECfmPhase.eTermCfm AndAlso _
             StartCfm(Globals.ECfmPhase.eTermCfm, mTerminalCmds, gPersistantSettings.CfmTerminalCalc, gPersistantSettings.CfmTerminalDarkPeriod) Then Return
         XmlFile.CloseDataFileAscii()
+        If gRecordingMode = ERecordingMode.eRSPCURVE Then
+            gPersistantSettings.ReadSettingsFile(gPersistantSettings.SettingsFilePath)
+            SendCfmLines(gPersistantSettings)
+        End If
         gCurrentResponseLevel = -1
         QueStatus("Recording stopped.", 1)
     End Sub
@@ -448,8 +460,13 @@ Public Class MainForm
         QueXmitCmd(gTransientSettings.BuildS9Line(1))
         QueXmitCmd(gTransientSettings.BuildS4Line)
         gTransientSettings.UpdateStdControls()
-        gSecondsTillNextEvent = CLng(Val(gScriptGasDT.Rows(gCurrentResponseLevel)("Acclimation")) * 60)
+        gSecondsTillNextEvent = LevelSeconds("Acclimation")
     End Sub
+
+    ' A column of the present level's script row, in minutes, as seconds.
+    Private Function LevelSeconds(ByVal aColumn As String) As Long
+        Return CLng(Val(gScriptGasDT.Rows(gCurrentResponseLevel)(aColumn)) * 60)
+    End Function
 
     ''' <summary>
     ''' Counts gSecondsTillNextEvent down once a second: a recording event in ePhoto, the end of
@@ -473,7 +490,7 @@ Public Class MainForm
                     TimerEvent.Enabled = False
                 ElseIf gRecordingMode = ERecordingMode.eRSPCURVE Then
                     gSaveNextM = True
-                    gSecondsTillNextEvent = CLng(Val(gScriptGasDT.Rows(gCurrentResponseLevel)("RecInterval")) * 60)
+                    gSecondsTillNextEvent = LevelSeconds("RecInterval")
                 Else
                     gSaveNextM = True
                     gSecondsTillNextEvent = mIntervals(gRecordingMode)
@@ -508,10 +525,10 @@ Public Class MainForm
 #Region "Chlorophyll fluorescence"
 
     ' The J4 command for each choice in SetCFMDlg's lists: 0 is Fv/Fm after the dark period (J3),
-    ' -1 none. Initial: PSII-SP, PSII-MP, Fv/Fm; repeated: none, PSII-SP, PSII-MP, Fs; terminal:
-    ' none, Fo', Fv/Fm.
+    ' -1 none. Initial: PSII-SP, PSII-MP, Fv/Fm; repeated: none, PSII-SP, PSII-MP, Fs (3, and 4 as
+    ' SettingsDlg and SetCfmResponse store it); terminal: none, Fo', Fv/Fm.
     Private ReadOnly mInitialCmds() As Integer = {10, 5, 0}
-    Private ReadOnly mRepeatedCmds() As Integer = {-1, 10, 5, 12}
+    Private ReadOnly mRepeatedCmds() As Integer = {-1, 10, 5, 12, 12}
     Private ReadOnly mTerminalCmds() As Integer = {-1, 14, 0}
 
     ''' <summary>
@@ -523,6 +540,7 @@ Public Class MainForm
         If Not IsCfm(gPersistantSettings.AccessoryId) OrElse aCalc < 0 OrElse aCalc >= aCmds.Length OrElse aCmds(aCalc) < 0 Then Return False
         gCfmStage = aStage
         mGasRecords = 0
+        gCfmSavePostData = False
         If aCmds(aCalc) = 0 Then
             gDarkPeriodWaited = 0
             gSecondsTillNextEvent = CLng(aDarkMinutes * 60)
@@ -548,6 +566,8 @@ Public Class MainForm
     Private Sub ResumePhoto()
         gTimerMode = ETimerMode.ePhoto
         gSecondsTillNextEvent = If(gRecording AndAlso gRecordingMode < ERecordingMode.eKEYPRESSONLY, mIntervals(gRecordingMode), 0)
+        ' A response curve waits its level's acclimation until the level's first record, then its RecInterval.
+        If gRecording AndAlso gRecordingMode = ERecordingMode.eRSPCURVE Then gSecondsTillNextEvent = LevelSeconds(If(gCurrentResponseRecord = 0, "Acclimation", "RecInterval"))
         TimerEvent.Enabled = gRecording AndAlso gRecordingMode <> ERecordingMode.eKEYPRESSONLY
     End Sub
 

@@ -22,8 +22,10 @@ Public Class CfmTests
         gRecordingMode = ERecordingMode.eKEYPRESSONLY
         gDataFilePath = "\Flash Disk\Ciras3\Data\"
         gDataFileName = "ZZ_cfm.xml"
+        gPSIIValid = True
         gMainForm.StartRecording()
         Assert.Equal(ETimerMode.eCfmTO, gTimerMode)
+        Assert.False(gPSIIValid)                    ' no value of an earlier recording is valid in this one
         Return lSaved
     End Function
 
@@ -46,6 +48,37 @@ Public Class CfmTests
             Assert.True(gFvFmValid)
             Assert.Equal(ETimerMode.ePhoto, gTimerMode)
             Assert.Equal(Enumerable.Repeat("m1", 10).Concat({"m2"}).ToArray(), RecordTypes())
+        Finally
+            gPersistantSettings = lSaved
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachMeasurementsRawSamplesComeJustBeforeItsOwnResult()
+        Dim lSaved As CirasLcsSettings = StartCfmRecording()
+        Try
+            gPersistantSettings.SavePhotosynthesis = True
+            gPersistantSettings.CfmRepeatedCalc = 1             ' PSII-SP again after a gas record
+            gPersistantSettings.CfmNthGasRecordCount = 1
+            gPersistantSettings.CfmTotalRepeatRecords = 1
+            Dim lT As DateTime = Now
+            gMainForm.DispatchLine(New TaggedString("m1,10,600,700,800,900,1000,1100,1200,1300,1400,1500") With {.myDT = lT})
+            gMainForm.DispatchLine(New TaggedString("m5,632,976,0.353,0.506,0.652,1.412,0") With {.myDT = lT})
+            gMainForm.DispatchLine(New TaggedString("R"))
+            gMainForm.DispatchLine(New TaggedString(ParsingTests.MLine("03905", "00125", "137", "00250", "0800", "1200", "00")) With {.myDT = lT.AddSeconds(10)})
+            gMainForm.DispatchLine(New TaggedString("m1,10,600,700,800,900,1000,1100,1200,1300,1400,1500") With {.myDT = lT.AddSeconds(20)})
+            gMainForm.DispatchLine(New TaggedString("m5,632,976,0.353,0.506,0.652,1.412,0") With {.myDT = lT.AddSeconds(20)})
+            gMainForm.StopRecording()
+            Dim lDoc As New XmlDocument
+            lDoc.Load(kFile)
+            File.Delete(kFile)
+            Dim lRecs As XmlNode() = lDoc.SelectNodes("//Ciras3DataRecord").Cast(Of XmlNode).ToArray()
+            Dim lWant As String() = Enumerable.Repeat("m1", 10).Concat({"m5", "M"}).Concat(Enumerable.Repeat("m1", 10)).Concat({"m5"}).ToArray()
+            Assert.Equal(lWant, lRecs.Select(Function(r) r.Attributes("RecType").Value).ToArray())
+            For Each lRaw As XmlNode In lRecs.Skip(12).Take(10)
+                Dim lAt As DateTime = DateTime.FromOADate(CDbl(lRaw.Attributes("ExcelTime").Value))
+                Assert.InRange(lAt, lT.AddSeconds(18.9), lT.AddSeconds(20))
+            Next
         Finally
             gPersistantSettings = lSaved
         End Try

@@ -87,4 +87,55 @@ Public Class RecordingTests
         File.Delete("\Flash Disk\CIRAS3\Response\ZZ_two.xml")
     End Sub
 
+    <Fact>
+    Public Sub ResponseCurveMeasuresItsScriptsCfmRowsAndKeepsItsLevelTiming()
+        Dim lInstrument As IO.Ports.SerialPort = Program.Instrument()
+        Dim lSaved As CirasLcsSettings = gPersistantSettings
+        gPersistantSettings = lSaved.Clone
+        gPersistantSettings.AccessoryId = CirasLcsSettings.EAccId.e18CFM
+        gPersistantSettings.SaveCalcCfm = True
+        gPersistantSettings.CfmInitialCalc = 2                  ' the settings say Fv/Fm first and last
+        gPersistantSettings.CfmTerminalCalc = 2
+        gPersistantSettings.CfmNthGasRecordCount = 1
+        gPersistantSettings.CfmTotalRepeatRecords = 1
+        Dim lScript As New RspScriptData
+        lScript.GetCfmDT().Rows.Clear()
+        lScript.GetDataDT().Rows.Add("1", "0.1", "2", "0.05", "600", "80", "25", "1000", "38-37-25-0")
+        lScript.GetCfmDT().Rows.Add("False", "True", "Initial", "ΦPSII-SP", "1", "50", "4", "0.8", "9000", "0.3", "6000", "5000", "4000", "3000", "2000")
+        lScript.GetCfmDT().Rows.Add("", "", "Repeated", "Fs")
+        lScript.GetCfmDT().Rows.Add("", "", "Terminal", "None")
+        lScript.GetDS().WriteXml("\Flash Disk\CIRAS3\Response\ZZ_cfm.xml")
+        gRecordingMode = ERecordingMode.eRSPCURVE
+        gResponseScriptFile = "ZZ_cfm.xml"
+        gDataFilePath = kFolder
+        gDataFileName = "ZZ_cfmcurve.xml"
+        Try
+            gMainForm.StartRecording()
+            gMainForm.DispatchLine(New TaggedString("m5,632,976,0.353,0.506,0.652,1.412,0"))
+            Assert.Equal(6, gSecondsTillNextEvent)              ' the level's acclimation, after the initial measurement
+            FeedRecords("06001")
+            gMainForm.DispatchLine(New TaggedString("m8,632,0"))
+            Assert.Equal(3, gSecondsTillNextEvent)              ' its RecInterval, after the repeated one
+            FeedRecords("06002")
+            Assert.False(gRecording)
+        Finally
+            gPersistantSettings = lSaved
+        End Try
+
+        Dim lJ As New List(Of String)
+        Try
+            Do
+                Dim lLine As String = lInstrument.ReadLine()
+                If lLine.StartsWith("J3") OrElse lLine.StartsWith("J4") Then lJ.Add(lLine)
+            Loop
+        Catch ex As TimeoutException
+        End Try
+        Assert.Equal({"J4,10", "J4,12"}, lJ.ToArray())
+        Dim lDoc As New XmlDocument
+        lDoc.Load(kFolder & gDataFileName)
+        Assert.Equal({"m5", "M", "m8", "M"}, lDoc.SelectNodes("//Ciras3DataRecord/@RecType").Cast(Of XmlNode).Select(Function(n) n.Value).ToArray())
+        File.Delete(kFolder & gDataFileName)
+        File.Delete("\Flash Disk\CIRAS3\Response\ZZ_cfm.xml")
+    End Sub
+
 End Class

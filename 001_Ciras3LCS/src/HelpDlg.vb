@@ -132,6 +132,8 @@ Public Class HelpDlg
         ' The browser takes no focus and no shortcuts, so pages change only through F3 and F4.
         Me.WebBrowser1.TabStop = False
         Me.WebBrowser1.WebBrowserShortcutsEnabled = False
+        ' The designed list runs 33 px past the form's bottom, which would hide its last lines.
+        Me.lbLog.Height = Me.ClientSize.Height - Me.lbLog.Top
 
         Select Case mTopic
             Case ETopics.eCalibrations

@@ -27,6 +27,18 @@ Public Class RecordingTests
         Next
     End Sub
 
+    ' The lines sent to the instrument, until none comes within the port's read time-out.
+    Private Shared Function SentLines(ByVal aPort As IO.Ports.SerialPort) As List(Of String)
+        Dim lLines As New List(Of String)
+        Try
+            Do
+                lLines.Add(aPort.ReadLine())
+            Loop
+        Catch ex As TimeoutException
+        End Try
+        Return lLines
+    End Function
+
     <Fact>
     Public Sub TimedRecordingGivesAFileThatViewSavedDlgLoads()
         Program.Started()
@@ -71,15 +83,7 @@ Public Class RecordingTests
         FeedRecords("02001")
         Assert.False(gRecording)
 
-        Dim lS4 As New List(Of String)
-        Try
-            Do
-                Dim lLine As String = lInstrument.ReadLine()
-                If lLine.StartsWith("S4") Then lS4.Add(lLine.Split(","c)(3))
-            Loop
-        Catch ex As TimeoutException
-        End Try
-        Assert.Equal({"600.0", "200.0"}, lS4.ToArray())
+        Assert.Equal({"600.0", "200.0"}, SentLines(lInstrument).Where(Function(l) l.StartsWith("S4")).Select(Function(l) l.Split(","c)(3)).ToArray())
         Dim lDoc As New XmlDocument
         lDoc.Load(kFolder & gDataFileName)
         Assert.Equal(3, lDoc.SelectNodes("/PelreZoCiras3/Ciras3DataRecord").Count)
@@ -122,15 +126,7 @@ Public Class RecordingTests
             gPersistantSettings = lSaved
         End Try
 
-        Dim lJ As New List(Of String)
-        Try
-            Do
-                Dim lLine As String = lInstrument.ReadLine()
-                If lLine.StartsWith("J3") OrElse lLine.StartsWith("J4") Then lJ.Add(lLine)
-            Loop
-        Catch ex As TimeoutException
-        End Try
-        Assert.Equal({"J4,10", "J4,12"}, lJ.ToArray())
+        Assert.Equal({"J4,10", "J4,12"}, SentLines(lInstrument).Where(Function(l) l.StartsWith("J3") OrElse l.StartsWith("J4")).ToArray())
         Dim lDoc As New XmlDocument
         lDoc.Load(kFolder & gDataFileName)
         Assert.Equal({"m5", "M", "m8", "M"}, lDoc.SelectNodes("//Ciras3DataRecord/@RecType").Cast(Of XmlNode).Select(Function(n) n.Value).ToArray())

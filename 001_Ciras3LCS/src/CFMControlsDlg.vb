@@ -94,6 +94,7 @@ Public Class CFMControlsDlg
             Case Keys.F8 'Help
                 Dim lHelp As New HelpDlg(HelpDlg.ETopics.eCFMControls)
                 lHelp.ShowDialog()
+                lHelp.Dispose()
 
 
             Case Else

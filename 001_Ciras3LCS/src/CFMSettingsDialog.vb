@@ -283,7 +283,7 @@ Public Class CFMSettingsDialog
             Catch ex As Exception
                 value = -1
             End Try
-            If value < 0 OrElse value > 2 Then
+            If value < 0.3 OrElse value > 2 Then
                 Dim dlg As New MsgDlg("Pulse duration must be between .3 and 2", "CIRAS-3")
                 dlg.ShowDialog()
                 Me.tbSatPulseDuration.Focus()

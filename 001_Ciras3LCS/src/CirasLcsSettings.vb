@@ -1039,7 +1039,7 @@ Public Class CirasLcsSettings
 
     ''' <summary>
     ''' Index into the repeated-calculation options written with the file. SetCfmResponse maps "Fs"
-    ''' to 4.
+    ''' to 3.
     ''' </summary>
     Public Property CfmRepeatedCalc() As Integer
         Get
@@ -1393,8 +1393,9 @@ Public Class CirasLcsSettings
             Dim tDirName = System.IO.Path.GetDirectoryName(aPath)
             tFileName = System.IO.Path.GetFileName(aPath)
 
-            ' When the file is missing, the analyzer-only defaults are built and saved first, then
-            ' read back below. SettingsFilePath must be set before WriteSettingFile, because that
+            ' When the file is missing, the analyzer-only defaults are built, saved first if the
+            ' analyzer-only file is also missing, then the analyzer-only file is read back below.
+            ' SettingsFilePath must be set before WriteSettingFile, because that
             ' method writes to it. The result is the analyzer-only set whatever accessory aPath
             ' named.
             If Not System.IO.File.Exists(aPath) Then
@@ -1406,7 +1407,9 @@ Public Class CirasLcsSettings
                 mSettingsFilePath = System.IO.Path.Combine(tDirName, tFileName)
                 AccessoryId = EAccId.eAO
                 ApplyDefaults()
-                WriteSettingFile()
+                If Not System.IO.File.Exists(mSettingsFilePath) Then
+                    WriteSettingFile()
+                End If
             Else
                 mSettingsFilePath = aPath
             End If
@@ -4005,7 +4008,7 @@ Public Class CirasLcsSettings
                 Case "ΦPSII-MP"
                     tI = 2
                 Case "Fs"
-                    tI = 4
+                    tI = 3
                 Case Else
                     tI = 0
             End Select

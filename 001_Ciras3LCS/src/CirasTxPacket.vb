@@ -480,7 +480,7 @@ Public Class CirasTxPacket
                 ' first one.
                 mFieldCount = fields.Length - 1
 
-                ReDim mFields(mFieldCount)
+                ReDim mFields(Math.Max(mFieldCount, 1.0))
                 mFields(0) = aLineTypeChar
                 Dim warmUpTemp As Double = 0
                 Try
@@ -832,9 +832,9 @@ Public Class CirasTxPacketB2
 
     Public Sub New(ByVal aString As String, ByVal aDT As DateTime)
         MyBase.New(aString, aDT)
-        ' Slots 2 to 9 carry the probe settings. A count below 9 is only logged, which leaves
+        ' Slots 2 to 9 carry the probe settings. A count below 10 is only logged, which leaves
         ' every setting at 0 or False.
-        If Me.FieldCount >= 9 Then
+        If Me.FieldCount >= 10 Then
             mProbeType = Double.Parse(Me(2))
             ' Any nonzero value counts as the PLC being present.
             If Double.Parse(Me(3)) = 0 Then

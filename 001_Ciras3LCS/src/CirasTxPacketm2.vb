@@ -11,7 +11,7 @@ Public Class CirasTxPacketm2
 
     Public Sub New(ByVal aString As String, ByVal aDT As DateTime)
         MyBase.New(aString, aDT)
-        If (Me.FieldCount >= 6) Then
+        If (Me.FieldCount >= 7) Then
             mFo = Double.Parse(Me(2))
             mFm = Double.Parse(Me(3))
             mFv = Double.Parse(Me(4))

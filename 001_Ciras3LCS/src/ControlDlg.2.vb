@@ -328,6 +328,7 @@ Partial Public Class ControlDlg
                             mSettings.CfmAbsFraction = lDlg.tbJfIIVal.Text
                         End If
                     End If
+                    lDlg.Dispose()
                 End If
                 Exit Sub
 

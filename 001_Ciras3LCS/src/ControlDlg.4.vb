@@ -251,10 +251,9 @@ Partial Public Class ControlDlg
                     ' Reaching here with result True means all four colour values were just stored
                     ' from the boxes. The sum therefore uses the current entries.
                     If result = True Then
-                        ' This is an exact Double comparison. Whole numbers such as 25 + 25 + 25 +
-                        ' 25 pass, while fractional entries can miss 100 by rounding and be
-                        ' rejected.
-                        If (mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue) <> 100 Then
+                        ' The sum is taken in Decimal, so fractional entries that add up to 100
+                        ' pass as well as whole numbers such as 25 + 25 + 25 + 25.
+                        If (CDec(mSettings.LEDRedValue) + CDec(mSettings.LEDGreenValue) + CDec(mSettings.LEDBlueValue) + CDec(mSettings.LEDWhiteValue)) <> 100D Then
                             Dim dlg As New OKDlg("The sum of red, green, blue and white must equal 100.", "CIRAS-3")
 
                             dlg.ShowDialog()
@@ -271,9 +270,9 @@ Partial Public Class ControlDlg
                     Try
                         mSettings.SetTpValue = Double.Parse(tbSetTp.Text)
                     Catch ex As Exception
-                        ' Unparseable text becomes 0, which is inside 0 to 45. So bad text here is
-                        ' accepted as 0 rather than rejected.
-                        mSettings.SetTpValue = 0
+                        ' Unparseable text becomes -1, which is outside 0 to 45, so bad text here
+                        ' is rejected.
+                        mSettings.SetTpValue = -1
                     End Try
                     If (mSettings.SetTpValue < 0) OrElse (mSettings.SetTpValue > 45) Then
                         Dim dlg As New OKDlg("Temperature must be between 0 and 45.", "CIRAS-3")

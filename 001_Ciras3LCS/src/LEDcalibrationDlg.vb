@@ -58,10 +58,10 @@ Public Class LEDcalibrationDlg
     Private Sub LEDcalibrationDlg_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         AllKeyDown(e.KeyData)
     End Sub
-    Private Sub btnF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF1.Click
         AllKeyDown(Keys.F1)
     End Sub
-    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF2.Click
         AllKeyDown(Keys.F2)
     End Sub
     Private Sub btnF3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF3.Click
@@ -79,7 +79,7 @@ Public Class LEDcalibrationDlg
     Private Sub btnF7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF7.Click
         AllKeyDown(Keys.F7)
     End Sub
-    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF8.Click
         AllKeyDown(Keys.F8)
     End Sub
     Private Sub btnF1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnF3.KeyDown, btnF4.KeyDown, btnF5.KeyDown, btnF6.KeyDown, btnF7.KeyDown

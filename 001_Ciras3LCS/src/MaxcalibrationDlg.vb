@@ -64,6 +64,7 @@ Public Class MaxcalibrationDlg
                 gTransientSettings.CO2ReferenceMode = "Find C Max for Approximate Control"
                 gMainForm.QueXmitCmd(gTransientSettings.BuildS4Line())
                 Graph1.Title.Text = String.Format("CO2r = 0 (μmol mol-1)        Calibration Started")
+                mStatCode = -1
                 mCalState = 0
 
 

@@ -19,6 +19,7 @@ Public Class ReLoadDataDlg
     Private m_dt As DataTable
     Private m_bw As BackgroundWorker
     Private mUserEdit As Boolean = False
+    Private mPendingFile As String = Nothing
 
 
     Private Enum EViewMode
@@ -322,7 +323,11 @@ Public Class ReLoadDataDlg
                     gMainForm.StatusBar1.Text = ""
 
                     ' set the worker thread to work on it
-                    m_bw.RunWorkerAsync(cbFiles.SelectedItem.ToString)
+                    If m_bw.IsBusy Then
+                        mPendingFile = cbFiles.SelectedItem.ToString
+                    Else
+                        m_bw.RunWorkerAsync(cbFiles.SelectedItem.ToString)
+                    End If
 
                 Catch zException
                     DebugLogWriteLine("ReloadDataDlg.IndexChange: " & zException.Message, ETrace.eShowErrors)
@@ -408,12 +413,14 @@ Public Class ReLoadDataDlg
                         dt = DateTime.FromOADate(zExcelTime)
                         zTime(0) = dt
                         Try
-                            ' A missing or unparseable value plots as 0 and is also counted in the
-                            ' axis range. Double.Parse uses the current culture.
+                            ' A missing column stops the plot and reports the Y variable as not
+                            ' in the file; an empty or unparseable value plots as 0. Double.Parse
+                            ' uses the current culture.
                             dValY = Double.Parse(CType(Row.Item(zYaxis), String))
 
                         Catch zException
                             dValY = 0.0#
+                            If Not m_dt.Columns.Contains(zYaxis) Then zShowErrorY = True
                         End Try
 
                         If dMinY = -2000.0 Then
@@ -432,6 +439,7 @@ Public Class ReLoadDataDlg
 
                             Catch zException
                                 dValX = 0.0#
+                                If Not m_dt.Columns.Contains(zXaxis) Then zShowErrorX = True
                             End Try
 
                             If dMinX = -2000.0 Then
@@ -507,6 +515,12 @@ Public Class ReLoadDataDlg
     ''' loaded table, so the grid and graph go on showing the last good file.
     ''' </summary>
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If mPendingFile IsNot Nothing Then
+            Dim zNext As String = mPendingFile
+            mPendingFile = Nothing
+            m_bw.RunWorkerAsync(zNext)
+            Exit Sub
+        End If
         If e.Error IsNot Nothing Then
             DebugLogWriteLine("ReloadDataDlg.Completed: " & e.Error.Message, ETrace.eShowErrors)
             gMainForm.StatusBar1.Text = "Invalid data file"
@@ -528,7 +542,9 @@ Public Class ReLoadDataDlg
 
 
         zFilePath = CType(e.Argument, String)
-        Thread.CurrentThread.Name = "worker thread"
+        If Thread.CurrentThread.Name Is Nothing Then
+            Thread.CurrentThread.Name = "worker thread"
+        End If
 
         ' With DTDs prohibited, a file that carries a DTD throws in ReadXml and is reported as
         ' "Invalid data file".

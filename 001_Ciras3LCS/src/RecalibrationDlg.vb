@@ -279,14 +279,16 @@ Public Class RecalibrationDlg
         Select Case aData.FieldCount
             Case 9 'Setup packet
                 Try
-                    ' A parse failure leaves the remaining current factors unchanged, and they
-                    ' stay 0 if no setup packet ever arrives. The fields parsed before the failure
-                    ' keep their new values.
+                    ' A parse failure aborts the calibration rather than showing partly updated
+                    ' current factors. They stay 0 if no setup packet ever arrives.
                     m_CurRefC = Double.Parse(aData(1)) 'ref co2
                     m_CurRefH = Double.Parse(aData(2)) 'ref h20
                     m_CurAnC = Double.Parse(aData(3)) 'an co2 mb
                     m_CurAnH = Double.Parse(aData(4)) 'an h2o mb
                 Catch ex As Exception
+                    LogFile.DebugLogWriteLine("Exception parsing recalib setup", ETrace.eShowErrors)
+                    AbortCalibration()
+                    Return
                 End Try
                 LogFile.DebugLogWriteLineTS("Rxed recalib setup", ETrace.eShowAll)
 
@@ -333,9 +335,11 @@ Public Class RecalibrationDlg
                             m_NewRefC = Double.Parse(aData(2))
                             m_NewAnC = Double.Parse(aData(4))
                         Catch ex As Exception
+                            LogFile.DebugLogWriteLine("Exception parsing Calib_CONF", ETrace.eShowErrors)
+                            AbortCalibration()
+                            Return
                         End Try
-                        ' If parsing failed, the previous new factor is shown, or 0 on the first
-                        ' result. "F4" formats 0.9671 as "0.9671".
+                        ' "F4" formats 0.9671 as "0.9671".
                         lblNewRef.Text = m_NewRefC.ToString("F4") ' 4 after decimal point
                         lblNewAn.Text = m_NewAnC.ToString("F4")
                         lblCurrentRef.Text = m_CurRefC
@@ -353,6 +357,9 @@ Public Class RecalibrationDlg
                             m_NewRefH = Double.Parse(aData(3))
                             m_NewAnH = Double.Parse(aData(5))
                         Catch ex As Exception
+                            LogFile.DebugLogWriteLine("Exception parsing Calib_CONF", ETrace.eShowErrors)
+                            AbortCalibration()
+                            Return
                         End Try
                         lblNewRef.Text = m_NewRefH.ToString("F4") ' 4 after decimal point
                         lblNewAn.Text = m_NewAnH.ToString("F4")

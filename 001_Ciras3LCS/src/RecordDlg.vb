@@ -106,8 +106,8 @@ Public Class RecordDlg
         End If
 
         lItems = lboxFiles.Items.Count
-        ' With a single item, nothing is selected.
-        If lItems > 1 Then
+        ' The last item is selected whenever the list is not empty.
+        If lItems > 0 Then
             lboxFiles.SelectedIndex = lItems - 1
         End If
 
@@ -334,7 +334,7 @@ Public Class RecordDlg
     Private Sub rbRspCrv_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbRspCrv.CheckedChanged
         If rbRspCrv.Checked Then
             cbRspFile.Enabled = True
-            If cbRspFile.SelectedIndex = -1 Then
+            If cbRspFile.SelectedIndex = -1 AndAlso cbRspFile.Items.Count > 0 Then
                 cbRspFile.SelectedIndex = 0
             End If
         Else

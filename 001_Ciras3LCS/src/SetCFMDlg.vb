@@ -287,7 +287,7 @@ Public Class SetCFMDlg
             Catch ex As System.Exception
                 lNum = -1
             End Try
-            If lNum < 0 Or lNum > 2 Then
+            If lNum < 0.3 Or lNum > 2 Then
                 Dim OkDialog As New OKDlg("Pulse duration must be between 0.3 and 2.", "CIRAS-3")
                 OkDialog.ShowDialog()
                 tbSatPulseDuration.Focus()

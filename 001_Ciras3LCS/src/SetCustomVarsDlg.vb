@@ -196,8 +196,9 @@ Public Class SetCustomVarsDlg
             Case System.Windows.Forms.Keys.F3    ' Help
             Case System.Windows.Forms.Keys.F4
             Case System.Windows.Forms.Keys.F8
-                Dim lHelpDlg As New HelpDlg(HelpDlg.ETopics.eSetCustom)
-                lHelpDlg.ShowDialog()
+                Using lHelpDlg As New HelpDlg(HelpDlg.ETopics.eSetCustom)
+                    lHelpDlg.ShowDialog()
+                End Using
 
             Case Else
                 lNewKeyDown = False

@@ -585,6 +585,7 @@ Public Class SetGraphDlg
             Case Keys.F8
                 Dim HD As New HelpDlg(HelpDlg.ETopics.eSetGraph)
                 HD.ShowDialog()
+                HD.Dispose()
             Case Else
                 iUsed = False
         End Select

@@ -360,12 +360,14 @@ Partial Public Class SettingsDlg
                 ' Double.Parse follows the current culture, so the decimal separator typed must
                 ' match the machine's regional settings.
                 d = Double.Parse(tbCO2rOptionIR.Text)
-                Select Case mSettings.CO2ReferenceMode
-                    Case "Exact Reference Air", "Approximate Reference Air"
-                        mSettings.CO2FixedRefValue = d
-                    Case "Fixed Analysis Air"
-                        mSettings.CO2FixedAValue = d
-                End Select
+                If d >= 0.0 AndAlso d <= 2000.0 Then
+                    Select Case mSettings.CO2ReferenceMode
+                        Case "Exact Reference Air", "Approximate Reference Air"
+                            mSettings.CO2FixedRefValue = d
+                        Case "Fixed Analysis Air"
+                            mSettings.CO2FixedAValue = d
+                    End Select
+                End If
             Catch ex As Exception
                 ' -1 lies below every allowed range, so unparsable text always fails the check
                 ' that follows.

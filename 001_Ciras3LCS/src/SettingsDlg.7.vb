@@ -91,10 +91,12 @@ Partial Public Class SettingsDlg
                     ' If the mode is none of the three named modes, the parsed value is only
                     ' range-checked, not stored.
                     d = Double.Parse(tbCO2rOption.Text)
-                    If mSettings.CO2ReferenceMode = "Exact Reference Air" OrElse mSettings.CO2ReferenceMode = "Approximate Reference Air" Then
-                        mSettings.CO2FixedRefValue = d
-                    ElseIf mSettings.CO2ReferenceMode = "Fixed Analysis Air" Then
-                        mSettings.CO2FixedAValue = d
+                    If d >= 0 AndAlso d <= 2000 Then
+                        If mSettings.CO2ReferenceMode = "Exact Reference Air" OrElse mSettings.CO2ReferenceMode = "Approximate Reference Air" Then
+                            mSettings.CO2FixedRefValue = d
+                        ElseIf mSettings.CO2ReferenceMode = "Fixed Analysis Air" Then
+                            mSettings.CO2FixedAValue = d
+                        End If
                     End If
                 Catch ex As System.Exception
                     ' -1 is below the lower bound of 0, so a parse failure reaches the range
@@ -325,10 +327,10 @@ Partial Public Class SettingsDlg
 
                 If success Then
                     ' This runs only after all four shares have passed, so each term is already
-                    ' between 0 and 100. The test is exact equality on the stored Doubles: 40 + 30
-                    ' + 20 + 10 passes, 40 + 30 + 20 + 9 does not. Focus goes to red because no
-                    ' single box is at fault.
-                    If mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue <> 100 Then
+                    ' between 0 and 100. The test is exact equality on the shares summed as
+                    ' Decimals: 40 + 30 + 20 + 10 passes, 40 + 30 + 20 + 9 does not. Focus goes to
+                    ' red because no single box is at fault.
+                    If CDec(mSettings.LEDRedValue) + CDec(mSettings.LEDGreenValue) + CDec(mSettings.LEDBlueValue) + CDec(mSettings.LEDWhiteValue) <> 100D Then
                         Dim hDlg As New OKDlg("The sum of red, green, blue and white must equal 100.", "CIRAS-3")
                         hDlg.ShowDialog()
                         tbRedPc.Focus()
@@ -345,7 +347,7 @@ Partial Public Class SettingsDlg
                     Try
                         d = Double.Parse(tbSetTemp.Text)
                     Catch ex As System.Exception
-                        d = 0.0
+                        d = -1.0
                     End Try
                     If d < 0 OrElse d > 45 Then 'still uncertain about this range
                         Dim hDlg As New OKDlg("Temperature must be between 0 and 45.", "CIRAS-3")
@@ -538,7 +540,7 @@ Partial Public Class SettingsDlg
                 End If
 
                 If success Then
-                    If mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue <> 100 Then
+                    If CDec(mSettings.LEDRedValue) + CDec(mSettings.LEDGreenValue) + CDec(mSettings.LEDBlueValue) + CDec(mSettings.LEDWhiteValue) <> 100D Then
                         Dim hDlg As New OKDlg("The sum of red, green, blue and white must equal 100.", "CIRAS-3")
                         hDlg.ShowDialog()
                         tbRedPcCF.Focus()
@@ -553,7 +555,7 @@ Partial Public Class SettingsDlg
                 Try
                     d = Double.Parse(tbSetTempCF.Text)
                 Catch ex As System.Exception
-                    d = 0.0
+                    d = -1.0
                 End Try
                 If d < 0 OrElse d > 45 Then 'still uncertain about this range
                     Dim hDlg As New OKDlg("Temperature must be between 0 and 45.", "CIRAS-3")

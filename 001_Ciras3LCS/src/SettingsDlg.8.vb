@@ -323,6 +323,7 @@ Partial Public Class SettingsDlg
                 ' shows nothing.
                 If HelpDlg IsNot Nothing Then
                     HelpDlg.ShowDialog()
+                    HelpDlg.Dispose()
                 End If
             Case Else
                 bVal = False

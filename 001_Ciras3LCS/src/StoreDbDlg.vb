@@ -392,11 +392,13 @@ Public Class StoreDbDlg
                     ' Level 0 gets four minutes of setup after the zero; later levels get three.
                     TimerDiffBal.Interval = (4 * 60 * 1000)
                     TimerDiffBal.Enabled = True
+                    btnF3.Enabled = True
                 End If
 
             Case ECALIBMODE.eSetupLevel
                 'timer will put us into the next state, or the F3 key will. 
                 If (aEvent = "F3") Then
+                    TimerDiffBal.Enabled = False
                     gMainForm.SendDiffBalCmd()
                     m_CalibMode = ECALIBMODE.eStartDb
                     btnF3.Enabled = False
@@ -430,6 +432,8 @@ Public Class StoreDbDlg
                         Dim TempStr As String = "Diff Bal failed. Try again." & vbCr
                         Dim MsgBoxBal As New OKDlg(TempStr, "Diff Bal Warning")
                         MsgBoxBal.ShowDialog()
+                        MsgBoxBal.Dispose()
+                        RestoreParameters()
                         btnF2.Enabled = True
                         m_CalibMode = ECALIBMODE.eNotStarted
 
@@ -480,6 +484,7 @@ Public Class StoreDbDlg
                                 Dim MsgBoxBal As New OKDlg(TempStr, "Diff Bal Warning")
                                 MsgBoxBal.ShowDialog()
                                 MsgBoxBal.Dispose()
+                                RestoreParameters()
                                 btnF2.Enabled = True
                                 m_CalibMode = ECALIBMODE.eNotStarted
                                 Exit Select
@@ -508,6 +513,7 @@ Public Class StoreDbDlg
                                 Dim MsgBoxBal As New OKDlg(StrTmp, "Diff Bal Warning")
                                 MsgBoxBal.ShowDialog()
                                 MsgBoxBal.Dispose()
+                                RestoreParameters()
                                 btnF2.Enabled = True
                                 m_CalibMode = ECALIBMODE.eNotStarted
                                 Exit Select
@@ -524,6 +530,7 @@ Public Class StoreDbDlg
                             m_CalibMode = ECALIBMODE.eSetupLevel
                             TimerDiffBal.Interval = 180 * 1000
                             TimerDiffBal.Enabled = True
+                            btnF3.Enabled = True
                         End If
                     End If
                 End If

@@ -317,12 +317,6 @@ Partial Public Class TabSettingsDlg
                     ' Double.Parse uses the current culture, so the decimal separator the user
                     ' types must match the Windows regional settings.
                     dblValue = Double.Parse(Me.tbCO2rOptionAO.Text)
-                    Select Case Me.mSettings.CO2ReferenceMode
-                        Case "Exact reference air", "Approximate reference air"
-                            Me.mSettings.CO2FixedRefValue = dblValue
-                        Case "Fixed analysis air"
-                            Me.mSettings.CO2FixedAValue = dblValue
-                    End Select
                 Catch ex As Exception
                     ' A failed parse becomes -1, which lies outside every allowed range. Text such
                     ' as "abc" or an empty box therefore shows the range message rather than an
@@ -333,8 +327,16 @@ Partial Public Class TabSettingsDlg
                 If (dblValue < 0 OrElse dblValue > 2000) Then
                     Dim dlg As New MsgDlg("CO2 value must be between 0 and 2000", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     Me.tbCO2rOptionAO.Focus()
                     result = False
+                Else
+                    Select Case Me.mSettings.CO2ReferenceMode
+                        Case "Exact reference air", "Approximate reference air"
+                            Me.mSettings.CO2FixedRefValue = dblValue
+                        Case "Fixed analysis air"
+                            Me.mSettings.CO2FixedAValue = dblValue
+                    End Select
                 End If
             End If
         End If
@@ -358,6 +360,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("H2O percent must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         Me.tbH2OrOptionAO.Focus()
                         result = False
                     End If
@@ -367,6 +370,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("H2O reference must be between 0 and 70", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         Me.tbH2OrOptionAO.Focus()
                         result = False
                     End If
@@ -376,6 +380,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("VPD must be between 0 and 10", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         Me.tbH2OrOptionAO.Focus()
                         result = False
                     End If
@@ -399,6 +404,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("Analyzer flow must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         Me.tbAnFlowAO.Focus()
                         result = False
                     End If
@@ -408,6 +414,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("Analyzer flow must be between 50 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         Me.tbAnFlowAO.Focus()
                         result = False
                     End If

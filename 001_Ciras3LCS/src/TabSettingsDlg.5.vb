@@ -38,6 +38,7 @@ Partial Public Class TabSettingsDlg
                 If (d < 0) OrElse (d > 2000) Then
                     Dim dlg As New MsgDlg("CO2 value must be between 0 and 2000", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     tbCO2rOption.Focus()
                     ok = False
                 End If
@@ -60,6 +61,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("H2O percent must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbH2OOption.Focus()
                         ok = False
                     End If
@@ -69,6 +71,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("H2O reference must be between 0 and 70", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbH2OOption.Focus()
                         ok = False
                     End If
@@ -78,6 +81,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("VPD must be between 0 and 10", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbH2OOption.Focus()
                         ok = False
                     End If
@@ -100,6 +104,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("Analyzer flow must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbAnFlow.Focus()
                         ok = False
                     End If
@@ -109,6 +114,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("Analyzer flow must be between 50 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbAnFlow.Focus()
                         ok = False
                     End If
@@ -131,6 +137,7 @@ Partial Public Class TabSettingsDlg
                 Else
                     Dim dlg As New MsgDlg("Cuvette flow must be between 150 and 500", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     tbCuvFlow.Focus()
                     ok = False
                 End If
@@ -152,6 +159,7 @@ Partial Public Class TabSettingsDlg
                         Else
                             Dim dlg As New MsgDlg("Intensity must be between 0 and 2500", "CIRAS-3")
                             dlg.ShowDialog()
+                            dlg.Dispose()
                             tbLightIntensityOption.Focus()
                             ok = False
                         End If
@@ -161,6 +169,7 @@ Partial Public Class TabSettingsDlg
                         Else
                             Dim dlg As New MsgDlg("Intensity must be between 0 and 2500", "CIRAS-3")
                             dlg.ShowDialog()
+                            dlg.Dispose()
                             tbLightIntensityOption.Focus()
                             ok = False
                         End If
@@ -170,6 +179,7 @@ Partial Public Class TabSettingsDlg
                         Else
                             Dim dlg As New MsgDlg("Intensity must be between 0 and 2500", "CIRAS-3")
                             dlg.ShowDialog()
+                            dlg.Dispose()
                             tbLightIntensityOption.Focus()
                             ok = False
                         End If
@@ -188,6 +198,7 @@ Partial Public Class TabSettingsDlg
                     If d < 0 OrElse d > 100 Then
                         Dim dlg As New MsgDlg("Red must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbRedPc.Focus()
                         ok = False
                     Else
@@ -203,6 +214,7 @@ Partial Public Class TabSettingsDlg
                     If d < 0 OrElse d > 100 Then
                         Dim dlg As New MsgDlg("Green must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbGreenPc.Focus()
                         ok = False
                     Else
@@ -218,6 +230,7 @@ Partial Public Class TabSettingsDlg
                     If d < 0 OrElse d > 100 Then
                         Dim dlg As New MsgDlg("Blue must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbBluePc.Focus()
                         ok = False
                     Else
@@ -233,6 +246,7 @@ Partial Public Class TabSettingsDlg
                     If d < 0 OrElse d > 100 Then
                         Dim dlg As New MsgDlg("White must be between 0 and 100", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbWhitePc.Focus()
                         ok = False
                     Else
@@ -243,9 +257,10 @@ Partial Public Class TabSettingsDlg
                     ' The total uses the four values just stored, so each one has already passed
                     ' its own check. The total must be exactly 100, e.g. 40 + 30 + 20 + 10. Focus
                     ' goes to red whichever channel is off.
-                    If (mSettings.LEDRedValue + mSettings.LEDGreenValue + mSettings.LEDBlueValue + mSettings.LEDWhiteValue <> 100) Then
+                    If (CDec(mSettings.LEDRedValue) + CDec(mSettings.LEDGreenValue) + CDec(mSettings.LEDBlueValue) + CDec(mSettings.LEDWhiteValue) <> 100) Then
                         Dim dlg As New MsgDlg("Sum of red, green, blue and white must be exactly 100%", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbRedPc.Focus()
                         ok = False
                     End If
@@ -260,11 +275,12 @@ Partial Public Class TabSettingsDlg
                     Try
                         d = Double.Parse(tbSetTemp.Text)
                     Catch ex As Exception
-                        d = 0
+                        d = -1
                     End Try
                     If d < 0 OrElse d > 45 Then
                         Dim dlg As New MsgDlg("Temperature must be between 0 and 45", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbSetTemp.Focus()
                         ok = False
                     Else
@@ -282,6 +298,7 @@ Partial Public Class TabSettingsDlg
                 If d < 0 OrElse d > 50 Then
                     Dim dlg As New MsgDlg("Leaf area must be between 0 and ?", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     tbLeafArea.Focus()
                     ok = False
                 Else
@@ -299,6 +316,7 @@ Partial Public Class TabSettingsDlg
                 If d < 0 OrElse d > 0.999 Then
                     Dim dlg As New MsgDlg("Resistance must be between 0 and .999", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     tbBR.Focus()
                     ok = False
                 Else
@@ -315,6 +333,7 @@ Partial Public Class TabSettingsDlg
                 If d < 0 OrElse d > 100 Then
                     Dim dlg As New MsgDlg("Stomatal percent must be between 0 and 100", "CIRAS-3")
                     dlg.ShowDialog()
+                    dlg.Dispose()
                     tbStomata.Focus()
                     ok = False
                 Else
@@ -361,6 +380,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("Chamber volume must be between 0 and 10000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbChamberVolume.Focus()
                 ok = False
             End If
@@ -377,6 +397,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("Chamber area must be between 0 and 1000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbChamberArea.Focus()
                 ok = False
             End If
@@ -393,6 +414,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("Collar volume must be between 0 and 5000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbCollarVolume.Focus()
                 ok = False
             End If
@@ -409,6 +431,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("Collar area must be between 0 and 1000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbCollarArea.Focus()
                 ok = False
             End If
@@ -425,6 +448,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("CO2 must be between 0 and 10000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbDeltaCO2.Focus()
                 ok = False
             End If
@@ -444,6 +468,7 @@ Partial Public Class TabSettingsDlg
             Else
                 Dim dlg As New MsgDlg("Time must be between 30 and 10000", "CIRAS-3")
                 dlg.ShowDialog()
+                dlg.Dispose()
                 tbDeltaTime.Focus()
                 ok = False
             End If
@@ -466,6 +491,7 @@ Partial Public Class TabSettingsDlg
                     Else
                         Dim dlg As New MsgDlg("Surface temperature must be between -5 and 60", "CIRAS-3")
                         dlg.ShowDialog()
+                        dlg.Dispose()
                         tbSurfaceTemperature.Focus()
                         ok = False
                     End If

@@ -154,6 +154,7 @@ Partial Public Class TabSettingsDlg
                 If Not mSettings.SaveCalcCfm Then
                     Dim CfmWarningDlg1 As New MsgDlg("This function is not available based on selected Accessory.", "CIRAS-3")
                     CfmWarningDlg1.ShowDialog()
+                    CfmWarningDlg1.Dispose()
                 Else
                     ' The current fields must validate before a sub-dialog opens, so an invalid
                     ' entry blocks it.
@@ -290,6 +291,7 @@ Partial Public Class TabSettingsDlg
             Case Keys.F8
                 Dim HDialog As New HelpDlg(HelpDlg.ETopics.eGlobalSettings)
                 HDialog.ShowDialog()
+                HDialog.Dispose()
             Case Else
                 Return False
         End Select

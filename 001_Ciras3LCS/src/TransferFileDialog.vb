@@ -49,7 +49,7 @@ Public Class TransferFileDialog
 
             ' If the first query throws, the second is skipped and both labels keep their earlier
             ' text.
-            NativeAPI.GetDiskFreeSpaceEx(Nothing, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace)
+            NativeAPI.GetDiskFreeSpaceEx(mIntDrivePrefix, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace)
             NativeAPI.GetDiskFreeSpaceEx(mExtDrivePrefix, mExtFreeSpaceCaller, mExtTotalSpace, mExtFreeSpace)
             Me.lblExtFreeSpace.Text = CStr(mExtFreeSpace / 1.0E6)
             Me.lblIntFreeSpace.Text = CStr(mIntFreeSpace / 1.0E6)
@@ -479,11 +479,16 @@ Public Class TransferFileDialog
             ' -- Check if there is room on internal memory
             ' -- Check that the internal drives exists
             '      If flash disk not found - clear out the visible free space
-            If NativeAPI.GetDiskFreeSpaceEx(Nothing, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0 Then
+            If NativeAPI.GetDiskFreeSpaceEx(mIntDrivePrefix, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0 Then
 
                 ' Same strict comparison as for export: a total equal to the free space is
                 ' refused.
                 If mExternalFilesCheckedSize < mIntFreeSpace Then
+
+                    ' -- Create import directory if it doesn't exist
+                    If Not IO.Directory.Exists(intPath) Then
+                        IO.Directory.CreateDirectory(intPath)
+                    End If
 
                     ' An exception on any file ends the loop. Earlier copies stay, and the error
                     ' is only logged.
@@ -552,6 +557,7 @@ Public Class TransferFileDialog
         For Each li As ListViewItem In lvInternalFiles.Items
 
             If li.Checked Then
+                Try
 
                 ' -- Get the file path
                 sName = li.SubItems(0).Text
@@ -571,6 +577,9 @@ Public Class TransferFileDialog
                     lvExternalFiles.Items(iIndex).SubItems(1).Text = ""
                 End If
 
+                Catch ex As Exception
+                    LogFile.DebugLogWriteLine("TransferFilesDlg.DeleteInternalFiles: " & ex.Message, Globals.ETrace.eShowErrors)
+                End Try
             End If
 
         Next
@@ -690,7 +699,7 @@ Public Class TransferFileDialog
                 RefreshInternalFiles()
                 ShowConflicts()
                 Try
-                    isClean = NativeAPI.GetDiskFreeSpaceEx(Nothing, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0
+                    isClean = NativeAPI.GetDiskFreeSpaceEx(mIntDrivePrefix, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0
                     If isClean Then
                         Me.lblIntFreeSpace.Text = CStr(mIntFreeSpace / 1.0E6)
                     Else
@@ -780,7 +789,7 @@ Public Class TransferFileDialog
                         RefreshInternalFiles()
                         ShowConflicts()
                         Try
-                            isClean = NativeAPI.GetDiskFreeSpaceEx(Nothing, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0
+                            isClean = NativeAPI.GetDiskFreeSpaceEx(mIntDrivePrefix, mIntFreeSpaceCaller, mIntTotalSpace, mIntFreeSpace) <> 0
                             If isClean Then
                                 Me.lblIntFreeSpace.Text = CStr(mIntFreeSpace / 1.0E6)
                             Else

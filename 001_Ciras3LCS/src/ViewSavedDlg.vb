@@ -29,6 +29,7 @@ Public Class ViewSavedDlg
     Private mdsetData As DataSet
     Private m_dt As DataTable
     Private m_bw As BackgroundWorker
+    Private mLoadPending As Boolean = False
     ''' <summary>
     ''' While False, the selection and radio-button handlers return at once. Load can then fill and
     ''' preselect the combo boxes without starting a file load or a redraw.
@@ -264,7 +265,7 @@ Public Class ViewSavedDlg
                     cbFiles.SelectedIndex = mFilesFound - 1
                 End If
             Else
-                mFilesFound = 0
+                mFilesFound = cbFiles.Items.Count
                 Dim dlg As New OKDlg("USB Flash Drive Not Detected.", "CIRAS-3")
                 dlg.ShowDialog()
             End If
@@ -304,9 +305,13 @@ Public Class ViewSavedDlg
                 gMainForm.LblStatusBar1.Text = "Please wait...this may take some time."
                 mdsetData = New DataSet()
                 gMainForm.LblStatusBar1.Text = ""
-                ' Only the path string crosses to the worker. RunWorkerAsync throws if a previous
-                ' load is still running, and that exception lands in the Catch below.
-                m_bw.RunWorkerAsync(cbFiles.SelectedItem.ToString)
+                ' Only the path string crosses to the worker. If a previous load is still running,
+                ' the selected file is loaded when that one completes.
+                If m_bw.IsBusy Then
+                    mLoadPending = True
+                Else
+                    m_bw.RunWorkerAsync(cbFiles.SelectedItem.ToString)
+                End If
 
             Catch ex
                 LogFile.DebugLogWriteLine("ReloadDataDlg.IndexChange: " & ex.Message, ETrace.eShowErrors)
@@ -378,11 +383,12 @@ Public Class ViewSavedDlg
                     aTime = DateTime.FromOADate(atTime)
                     aTimeA(0) = aTime
                     Try
-                        ' A file without this column makes Item throw. The point is then plotted
-                        ' as 0 rather than skipping the row.
+                        ' A file without this column makes Item throw. The missing flag is then
+                        ' set and the graph is cleared below.
                         aVal = Double.Parse(atRow.Item(yAxisName))
                     Catch ex
                         aVal = 0 ' field not in saved file
+                        If Not m_dt.Columns.Contains(yAxisName) Then missingYName = True
                     End Try
                     If yMin = -2000 Then
                         yMin = aVal
@@ -396,6 +402,7 @@ Public Class ViewSavedDlg
                             aValX = Double.Parse(atRow.Item(xAxisName))
                         Catch ex
                             aValX = 0 ' field not in saved file
+                            If Not m_dt.Columns.Contains(xAxisName) Then missingXName = True
                         End Try
                         If xMin = -2000 Then
                             xMin = aValX
@@ -451,6 +458,13 @@ Public Class ViewSavedDlg
     End Sub
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If mLoadPending Then
+            mLoadPending = False
+            If mFilesFound > 0 AndAlso cbFiles.SelectedItem IsNot Nothing Then
+                m_bw.RunWorkerAsync(cbFiles.SelectedItem.ToString)
+                Exit Sub
+            End If
+        End If
         ' On error, the previous table and graph are left on screen. e.Result must not be read in
         ' this case.
         If e.Error IsNot Nothing Then
@@ -476,7 +490,9 @@ Public Class ViewSavedDlg
         Dim atTime As Double
         Dim file As String = CStr(e.Argument)
 
-        Threading.Thread.CurrentThread.Name = "worker thread"
+        If Threading.Thread.CurrentThread.Name Is Nothing Then
+            Threading.Thread.CurrentThread.Name = "worker thread"
+        End If
 
         mdsetData.ReadXml(file)
         ' This is Nothing if the file has no Ciras3DataRecord table. The Columns.Add on the next

@@ -8,9 +8,9 @@ Public Class YesNoDlg
         ' The global flags are read only here on Load, so they must be set before the dialog is
         ' shown.
         If gYesNoDlg_YesDefFlag = True Then
-            Me.btn1.Focus()
+            Me.ActiveControl = Me.btn1
         Else
-            Me.btn2.Focus()
+            Me.ActiveControl = Me.btn2
         End If
         If gYesNoDlg_HideSecFlag = True Then
             Me.btn2.Visible = False

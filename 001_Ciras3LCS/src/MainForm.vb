@@ -526,7 +526,7 @@ Public Class MainForm
 
     ' The J4 command for each choice in SetCFMDlg's lists: 0 is Fv/Fm after the dark period (J3),
     ' -1 none. Initial: PSII-SP, PSII-MP, Fv/Fm; repeated: none, PSII-SP, PSII-MP, Fs (3, and 4 as
-    ' SettingsDlg and SetCfmResponse store it); terminal: none, Fo', Fv/Fm.
+    ' settings files written before held it); terminal: none, Fo', Fv/Fm.
     Private ReadOnly mInitialCmds() As Integer = {10, 5, 0}
     Private ReadOnly mRepeatedCmds() As Integer = {-1, 10, 5, 12, 12}
     Private ReadOnly mTerminalCmds() As Integer = {-1, 14, 0}

@@ -249,7 +249,7 @@ Partial Public Class SettingsDlg
                                         Case 1
                                             Settings.CfmRepeatedCalc = 2
                                         Case 2
-                                            Settings.CfmRepeatedCalc = 4
+                                            Settings.CfmRepeatedCalc = 3
                                     End Select
                                 Case Else
                                     Settings.CfmRepeatedCalc = CfmDlg.cbRepeatedCfm.SelectedIndex

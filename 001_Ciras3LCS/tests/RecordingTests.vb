@@ -45,14 +45,18 @@ Public Class RecordingTests
         gRecordingMode = ERecordingMode.eALL
         gDataFilePath = kFolder
         gDataFileName = "ZZ_timed.xml"
+        gComments = True
+        gCommentValue = "Leaf 3 & 4 ""shaded"" <A>"
         gMainForm.StartRecording()
         FeedRecords("03901", "03955", "04012")
         gMainForm.StopRecording()
+        gComments = False
 
         Assert.False(gRecording)
         Dim lDoc As New XmlDocument
         lDoc.Load(kFolder & gDataFileName)
         Assert.Equal(3, lDoc.SelectNodes("/PelreZoCiras3/Ciras3DataRecord[@RecType='M']").Count)
+        Assert.Equal(gCommentValue, lDoc.SelectSingleNode("//Ciras3DataRecord/@Comment").Value)
 
         Dim lView As New ViewSavedDlg
         lView.Show()
@@ -61,6 +65,20 @@ Public Class RecordingTests
         Assert.Equal({"390.10", "395.50", "401.20"}, lTable.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CO2r"))).ToArray())
         lView.Close()
         File.Delete(kFolder & gDataFileName)
+    End Sub
+
+    <Fact>
+    Public Sub ResponseCurveChosenWithNoScriptsLeavesTheScriptUnselected()
+        Program.Started()
+        gRecordingMode = ERecordingMode.eALL
+        Dim lDlg As New RecordDlg(gMainForm)
+        Try
+            lDlg.Show()
+            lDlg.rbRspCrv.Checked = True                            ' the response folder holds no script
+            Assert.Equal(-1, lDlg.cbRspFile.SelectedIndex)
+        Finally
+            lDlg.Close()
+        End Try
     End Sub
 
     <Fact>

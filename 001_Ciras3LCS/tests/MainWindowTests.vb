@@ -23,6 +23,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub AMissingSettingsFileGivesTheSavedAnalyzerOnlySettings()
+        Program.Started()
+        Dim lSettings As CirasLcsSettings = gPersistantSettings.Clone
+        lSettings.CO2FixedRefValue = 456
+        lSettings.WriteSettingFile()
+        Try
+            lSettings.ReadSettingsFile("\Flash Disk\Ciras3\Settings\ZZ_gone.xml")
+            Assert.EndsWith("Analyzer Only.xml", lSettings.SettingsFilePath)
+            Assert.Equal(456, lSettings.CO2FixedRefValue)
+        Finally
+            gPersistantSettings.WriteSettingFile()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QueStatusKeepsTheLastHundred()
         Dim lForm As MainForm = Program.Started()
         For i As Integer = 1 To 150

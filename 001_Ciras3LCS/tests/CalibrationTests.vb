@@ -112,7 +112,7 @@ Public Class CalibrationTests
             Assert.True(lDlg.btnF2.Enabled)
             Press(lDlg, Keys.F2)
             lInstrument.ReadLine()
-            Feed(M("05000", "150", "1000", "00"), "E0,50", M("15000", "150", "1000", "00"), M("15000", "150", "1000", "00"))
+            Feed(M("05000", "150", "1000", "00"), M("05000", "150", "1000", "00"), "E0,50", M("15000", "150", "1000", "00"), M("15000", "150", "1000", "00"))
             Assert.Equal("CO2r = 1500 (μmol mol-1)        Max C succeeded.", lDlg.Graph1.Title.Text)
             Press(lDlg, Keys.F1)                                             ' back to the mode it had
             Assert.Equal(lMode, gTransientSettings.CO2ReferenceMode)
@@ -225,6 +225,33 @@ Public Class CalibrationTests
             Assert.True(gPersistantSettings.DiffBalsStored)
             Assert.Equal(f(2), gPersistantSettings.Cc)
         Finally
+            gPersistantSettings = lSaved
+            lDlg.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StoredDiffBalSkipsASettlingTimeWithF3AndAFailedLevelPutsTheSettingsBack()
+        Dim lInstrument As SerialPort = Program.Instrument()
+        Dim lSaved As CirasLcsSettings = gPersistantSettings
+        gPersistantSettings = lSaved.Clone
+        Dim lDlg As New StoreDbDlg
+        AddHandler Application.Idle, AddressOf CloseOKDlg
+        Try
+            lDlg.Show()
+            Press(lDlg, Keys.F2)
+            Assert.Equal({"S1", "Sz"}, {lInstrument.ReadLine().Substring(0, 2), lInstrument.ReadLine()})
+            Feed("Z,00025", M("04000", "150", "1000", "00"))
+            Assert.StartsWith("S4", lInstrument.ReadLine())
+            Press(lDlg, Keys.F3)                                             ' the level's settling time skipped
+            Assert.Equal("Sd", lInstrument.ReadLine())
+            Feed("Y,00018", M("00050", "002", "1000", "00"))
+            Assert.Equal("k114900110,", lInstrument.ReadLine())
+            Feed("k114900110,3F8000003F800000" & BigEndianHex(25) & BigEndianHex(0.1))   ' CO2 offset out of range
+            Assert.Equal({"S1", "S4"}, {lInstrument.ReadLine().Substring(0, 2), lInstrument.ReadLine().Substring(0, 2)})
+            Assert.Equal(lSaved.ZeroMode, gPersistantSettings.ZeroMode)
+        Finally
+            RemoveHandler Application.Idle, AddressOf CloseOKDlg
             gPersistantSettings = lSaved
             lDlg.Close()
         End Try

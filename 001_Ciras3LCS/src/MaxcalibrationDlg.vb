@@ -105,7 +105,7 @@ Public Class MaxcalibrationDlg
     Private Sub btnF7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF7.Click
         AllKeyDown(Keys.F7)
     End Sub
-    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF8.Click
         AllKeyDown(Keys.F8)
     End Sub
     Private Sub btnF1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _

@@ -104,7 +104,7 @@ Public Class MidcalibrationDlg
         AllKeyDown(Keys.F1)
     End Sub
 
-    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF2.Click
         AllKeyDown(Keys.F2)
     End Sub
 
@@ -112,11 +112,11 @@ Public Class MidcalibrationDlg
         AllKeyDown(Keys.F3)
     End Sub
 
-    Private Sub btnF4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF4.Click
         AllKeyDown(Keys.F4)
     End Sub
 
-    Private Sub btnF5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF5.Click
         AllKeyDown(Keys.F5)
     End Sub
 

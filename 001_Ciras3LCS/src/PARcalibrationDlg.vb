@@ -138,13 +138,13 @@ Public Class PARcalibrationDlg
         AllKeyDown(e.KeyData)
     End Sub
 
-    Private Sub btnF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF1.Click
         AllKeyDown(Keys.F1)
     End Sub
-    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF2.Click
         AllKeyDown(Keys.F2)
     End Sub
-    Private Sub btnF3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF3.Click
         AllKeyDown(Keys.F3)
     End Sub
     Private Sub btnF4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF4.Click
@@ -156,10 +156,10 @@ Public Class PARcalibrationDlg
     Private Sub btnF6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF6.Click
         AllKeyDown(Keys.F6)
     End Sub
-    Private Sub btnF7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF7.Click
         AllKeyDown(Keys.F7)
     End Sub
-    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnF8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnF8.Click
         AllKeyDown(Keys.F8)
     End Sub
 

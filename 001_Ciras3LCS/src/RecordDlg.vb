@@ -277,15 +277,15 @@ Public Class RecordDlg
         AllKeyDown(e.KeyData)
     End Sub
 
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
         AllKeyDown(Keys.F1)
     End Sub
 
-    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
         AllKeyDown(Keys.F2)
     End Sub
 
-    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn3.Click
         AllKeyDown(Keys.F3)
     End Sub
 
@@ -293,7 +293,7 @@ Public Class RecordDlg
         AllKeyDown(Keys.F4)
     End Sub
 
-    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5.Click
         AllKeyDown(Keys.F5)
     End Sub
 

@@ -1,5 +1,5 @@
 Public Class AboutDlg
-    Private Sub MsgDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AboutDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim screen As RectangleF
         screen.Height = 550
         screen.Width = 1020

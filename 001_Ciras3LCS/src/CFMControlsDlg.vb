@@ -29,7 +29,7 @@ Public Class CFMControlsDlg
     ''' True before the form is shown. This method therefore clears Modified first and then restores
     ''' the title, and that order must be kept.
     ''' </summary>
-    Private Sub CFMControlDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CFMControlsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         Label16.Text = "Leaf abs. factor  α"
         Label17.Text = "PSII abs. fraction  β"

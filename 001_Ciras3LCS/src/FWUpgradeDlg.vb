@@ -516,7 +516,7 @@ Public Class FWUpgradeDlg
         AllKeyDown(Keys.F8)
     End Sub
 
-    Private Sub btn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FWUpgradeDlg_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         AllKeyDown(e.KeyData)
     End Sub
 #End Region

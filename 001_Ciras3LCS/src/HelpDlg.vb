@@ -272,7 +272,7 @@ Public Class HelpDlg
     ''' The form previews every key (KeyPreview) and handles the function keys, so they work once whichever
     ''' control has focus; the other keys go on to the log list.
     ''' </summary>
-    Private Sub btnF1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub HelpDlg_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         e.Handled = e.KeyData >= Keys.F1 AndAlso e.KeyData <= Keys.F8
         AllKeyDown(e.KeyData)
     End Sub

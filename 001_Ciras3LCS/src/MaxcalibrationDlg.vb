@@ -13,7 +13,7 @@ Public Class MaxcalibrationDlg
     ''' </summary>
     Private mCalState As Integer = -1       '-1='Not Tested',0='Started',1='In Progress',2='Passed',3='Failed'
 
-    Private Sub MidcalibrationDlg_Closing _
+    Private Sub MaxcalibrationDlg_Closing _
      (ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
 
         ' Undoes the AddHandler calls in Load so packets stop reaching this form once it closes.

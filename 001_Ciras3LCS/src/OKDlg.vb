@@ -22,7 +22,7 @@ Public Class OKDlg
 
     End Sub
 
-    Private Sub MsgDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OKDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rectF As RectangleF = New RectangleF(0.0F, 0.0F, 1020.0F, 550.0F)
         ' Centres on a fixed 1020x550 area, not the actual screen; for example, a form 500 high
         ' gets Top 25.

@@ -36,7 +36,7 @@ Public Class SetCFMDlg
 
 #Region "Constructors"
 
-    Private Sub CFMDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SetCFMDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
 
         ' mUserEdit starts False and becomes True only at the end of Load. Values put into the

@@ -88,7 +88,7 @@ Public Class SetClockDlg
     ''' KeyPreview is on, so this handler gets function keys before the focused date or time picker
     ''' does.
     ''' </summary>
-    Private Sub ClockDialog_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub SetClockDlg_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Call AllKeyDown(e.KeyData)
     End Sub
 

@@ -13,7 +13,7 @@ Partial Public Class SettingsDlg
     ''' <summary>
     ''' Settings must be assigned before the form loads, since every step here reads mSettings.
     ''' </summary>
-    Private Sub TabSettingsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SettingsDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         mSetInfoList = New ArrayList()
         cbConfiguration.Items.Clear()

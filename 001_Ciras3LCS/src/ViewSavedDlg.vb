@@ -39,13 +39,13 @@ Public Class ViewSavedDlg
     ''' <summary>
     ''' Detaches the worker handlers added in Load.
     ''' </summary>
-    Private Sub ReLoadDataDlg_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
+    Private Sub ViewSavedDlg_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         RemoveHandler m_bw.DoWork, AddressOf mBW_DoWork
         RemoveHandler m_bw.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
 
     End Sub
 
-    Private Sub ReLoadDataDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ViewSavedDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.ClientSize = New Size(1020, 551)   ' under Mono the Designer's ClientSize comes out 19 px short
         Dim dataFolder As String = ""
         Dim fileList() As String = Nothing

@@ -559,23 +559,23 @@ Public Class TransferFileDialog
             If li.Checked Then
                 Try
 
-                ' -- Get the file path
-                sName = li.SubItems(0).Text
-                sPath = mInternalMemoryPaths.Item(sName)
+                    ' -- Get the file path
+                    sName = li.SubItems(0).Text
+                    sPath = mInternalMemoryPaths.Item(sName)
 
-                ' -- Get a FileInfo object associated with the file
-                Dim fi As New System.IO.FileInfo(sPath)
+                    ' -- Get a FileInfo object associated with the file
+                    Dim fi As New System.IO.FileInfo(sPath)
 
-                ' -- Delete the file from the CIRAS-3
-                fi.Delete()
+                    ' -- Delete the file from the CIRAS-3
+                    fi.Delete()
 
-                ' The matching row in the other list is found by key index, which equals its row
-                ' index.
-                If li.SubItems(1).Text = "*" Then
-                    ' -- Delete the * in the external memory box
-                    Dim iIndex As Integer = mExternalMemoryPaths.IndexOfKey(sName)
-                    lvExternalFiles.Items(iIndex).SubItems(1).Text = ""
-                End If
+                    ' The matching row in the other list is found by key index, which equals its row
+                    ' index.
+                    If li.SubItems(1).Text = "*" Then
+                        ' -- Delete the * in the external memory box
+                        Dim iIndex As Integer = mExternalMemoryPaths.IndexOfKey(sName)
+                        lvExternalFiles.Items(iIndex).SubItems(1).Text = ""
+                    End If
 
                 Catch ex As Exception
                     LogFile.DebugLogWriteLine("TransferFilesDlg.DeleteInternalFiles: " & ex.Message, Globals.ETrace.eShowErrors)

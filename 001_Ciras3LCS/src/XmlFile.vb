@@ -2,13 +2,6 @@ Module XmlFile
 
     Private Const ccQ As Char = Chr(34) '"
 
-    ' Returns the text with the characters that are special inside a quoted XML attribute
-    ' replaced by entity references.
-    Private Function XmlAttrText(ByVal aText As String) As String
-        If aText Is Nothing Then Return ""
-        Return aText.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace(ccQ.ToString(), "&quot;")
-    End Function
-
     '**********************************************************************
     '*
     '*             Sub:    OpenDataFileAscii
@@ -132,7 +125,7 @@ Module XmlFile
                             ' the time of day as the fraction. A 0.1 s step adds about 0.00000116.
                             aSB.Append(" ExcelTime=").Append(ccQ).Append(rawTs.ToOADate.ToString).Append(ccQ)
                             If gComments Then
-                                aSB.Append(" Comment=").Append(ccQ).Append(XmlAttrText(gCommentValue)).Append(ccQ)
+                                aSB.Append(" Comment=").Append(ccQ).Append(Security.SecurityElement.Escape(gCommentValue)).Append(ccQ)
                             Else
                                 aSB.Append(" Comment=").Append(ccQ).Append("").Append(ccQ)
                             End If
@@ -170,7 +163,7 @@ Module XmlFile
                 aSB.Append("<Ciras3DataRecord").Append(" RecType=").Append(ccQ).Append(aRecord.RecType).Append(ccQ)
                 aSB.Append(" ExcelTime=").Append(ccQ).Append(aRecord.RecDT.ToOADate.ToString).Append(ccQ)
                 If gComments Then
-                    aSB.Append(" Comment=").Append(ccQ).Append(XmlAttrText(gCommentValue)).Append(ccQ)
+                    aSB.Append(" Comment=").Append(ccQ).Append(Security.SecurityElement.Escape(gCommentValue)).Append(ccQ)
                 Else
                     aSB.Append(" Comment=").Append(ccQ).Append("").Append(ccQ)
                 End If
@@ -244,7 +237,7 @@ Module XmlFile
                 aSB.Append("<Ciras3DataRecord").Append(" RecType=").Append(ccQ).Append("m1").Append(ccQ)
                 aSB.Append(" ExcelTime=").Append(ccQ).Append(rawTs.ToOADate.ToString).Append(ccQ)
                 If gComments Then
-                    aSB.Append(" Comment=").Append(ccQ).Append(XmlAttrText(gCommentValue)).Append(ccQ)
+                    aSB.Append(" Comment=").Append(ccQ).Append(Security.SecurityElement.Escape(gCommentValue)).Append(ccQ)
                 Else
                     aSB.Append(" Comment=").Append(ccQ).Append("").Append(ccQ)
                 End If
@@ -321,7 +314,7 @@ Module XmlFile
             aSB.Append("<Ciras3DataRecord").Append(" RecType=").Append(ccQ).Append("E").Append(ccQ)
             aSB.Append(" ExcelTime=").Append(ccQ).Append(Now.ToOADate.ToString).Append(ccQ)
             If gComments Then
-                aSB.Append(" Comment=").Append(ccQ).Append(XmlAttrText(gCommentValue)).Append(ccQ)
+                aSB.Append(" Comment=").Append(ccQ).Append(Security.SecurityElement.Escape(gCommentValue)).Append(ccQ)
             Else
                 aSB.Append(" Comment=").Append(ccQ).Append("").Append(ccQ)
             End If
